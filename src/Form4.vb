@@ -1,0 +1,101 @@
+Public Class Form4
+    Private Sub KryptonButton2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles KryptonButton2.Click
+
+        Try
+            ' Reset reloads the saved file and closes, so unsaved edits are dropped.
+            Dim sr As IO.TextReader = IO.File.OpenText(Common.AppPath & "\resource.txt")
+            TextBox1.Text = sr.ReadToEnd
+            sr.Close()
+        Catch exp As Exception
+        End Try
+
+        Me.Close()
+
+    End Sub
+    Private Sub KryptonButton1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles KryptonButton1.Click
+
+        Try
+            ' Overwrites the file, and WriteLine adds a trailing newline on each save.
+            Dim sw As IO.TextWriter = IO.File.CreateText(Common.AppPath & "\resource.txt")
+            sw.WriteLine(TextBox1.Text)
+            sw.Flush()
+            sw.Close()
+        Catch exp As Exception
+        End Try
+
+        'set options
+        Form3.AppSettings.PostCleanup = Me.CheckBox1.Checked
+
+        Me.Close()
+
+    End Sub
+    Private Sub Form4_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        'get resource data (words to ignore)
+        Try
+            Dim sr As IO.TextReader = IO.File.OpenText(Common.AppPath & "\resource.txt")
+            TextBox1.Text = sr.ReadToEnd
+            sr.Close()
+        Catch exp As Exception
+        End Try
+
+        'set options
+        Me.CheckBox1.Checked = Form3.AppSettings.PostCleanup
+
+    End Sub
+
+    Private Sub KryptonLinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As System.EventArgs)
+
+
+    End Sub
+    ''' <summary>
+    ''' Applies each nonblank line of the form "find = replacement" to the OCR result, in order,
+    ''' each rule working on the output of the one before. Matching is case-sensitive. Example: "teh
+    ''' = the" splits at position 4, giving "teh" and "the".
+    ''' </summary>
+    Public Sub PostProc()
+
+        Dim pos As Integer = 0
+        Dim ret As Object = ClipboardBrowser.OCRResult.Text
+        Dim i As Integer
+        Dim extract As Object
+        Dim replace As Object
+
+        For Each l As String In TextBox1.Lines
+
+            ' pos advances with the loop, so this reads the same line as l.
+            Dim s As Object = Trim(Me.TextBox1.Lines(pos).ToString)
+
+            If s <> String.Empty Then
+
+                i = InStr(s, " =", CompareMethod.Text)
+
+                If i > 0 Then
+
+                    extract = Trim(s.ToString.Substring(0, i - 1))
+                    replace = Trim(s.ToString.Substring(i + 1, s.ToString.Length - i - 1))
+
+                    ret = ret.ToString.Replace(extract, replace)
+
+                End If
+
+            End If
+
+            pos = pos + 1
+
+        Next
+
+        ClipboardBrowser.OCRResult.Text = ret
+
+    End Sub
+
+    Private Sub KryptonLinkLabel1_LinkClicked_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles KryptonLinkLabel1.LinkClicked
+
+        'Post proc
+        PostProc()
+
+        Me.Close()
+
+    End Sub
+
+End Class

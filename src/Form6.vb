@@ -1,0 +1,10 @@
+''' <summary>
+''' Handles binds this; renaming KryptonButton1 needs this clause updated.
+''' </summary>
+Public Class Form6
+
+
+    Private Sub KryptonButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonButton1.Click
+
+    End Sub
+End Class
