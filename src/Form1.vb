@@ -4,6 +4,7 @@ Imports System.Net
 
 Public Class Form1
     Public QP As PDFLibrary
+    Public Shared oForm As Form1
 
     Private Sub Form1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim i As Integer
@@ -29,6 +30,7 @@ Public Class Form1
         ' already set.
         On Error Resume Next
 
+        oForm = Me
         ProgramSettings.usecompub = False
         tlabel1.Visible = False
         Label1.Visible = False
@@ -704,7 +706,7 @@ Public Class Form1
         StartOCR_Click()
         ToolStripButton2.Enabled = True
         My.Settings.lang = combo1.SelectedIndex
-        If Form5.CheckBox3.Checked Then Form5.PostProc()
+        If Form5.CheckBox1.Checked Then Form5.PostProc()
 
     End Sub
 
@@ -719,7 +721,7 @@ Public Class Form1
         For i As Integer = 1 To ProgramSettings.maxpages
 
             If ProgramSettings.stopper Then Exit For
-            Form6.Label1.Text = "Working on page : " & Str(i)
+            Form6.KryptonLabel1.Text = "Working on page : " & Str(i)
             Nextpage(i)
             StartOCR_Click()
             Form6.BringToFront()
@@ -730,7 +732,7 @@ Public Class Form1
         Form6.Hide()
         My.Settings.lang = combo1.SelectedIndex
         ' Post-processing runs once after all pages, not after each page.
-        If Form5.CheckBox3.Checked Then Form5.PostProc()
+        If Form5.CheckBox1.Checked Then Form5.PostProc()
         ToolStripButton2.Enabled = True
         ProgramSettings.stopper = False
     End Sub

@@ -1,9 +1,9 @@
-Public Class Form4
+Public Class Form5
     Private Sub KryptonButton2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles KryptonButton2.Click
 
         Try
             ' Reset reloads the saved file and closes, so unsaved edits are dropped.
-            Dim sr As IO.TextReader = IO.File.OpenText(Common.AppPath & "\resource.txt")
+            Dim sr As IO.TextReader = IO.File.OpenText(Application.StartupPath & "\resource.txt")
             TextBox1.Text = sr.ReadToEnd
             sr.Close()
         Catch exp As Exception
@@ -16,7 +16,7 @@ Public Class Form4
 
         Try
             ' Overwrites the file, and WriteLine adds a trailing newline on each save.
-            Dim sw As IO.TextWriter = IO.File.CreateText(Common.AppPath & "\resource.txt")
+            Dim sw As IO.TextWriter = IO.File.CreateText(Application.StartupPath & "\resource.txt")
             sw.WriteLine(TextBox1.Text)
             sw.Flush()
             sw.Close()
@@ -24,7 +24,7 @@ Public Class Form4
         End Try
 
         'set options
-        Form3.AppSettings.PostCleanup = Me.CheckBox1.Checked
+        My.Settings.PostCleanup = Me.CheckBox1.Checked
 
         Me.Close()
 
@@ -33,14 +33,14 @@ Public Class Form4
 
         'get resource data (words to ignore)
         Try
-            Dim sr As IO.TextReader = IO.File.OpenText(Common.AppPath & "\resource.txt")
+            Dim sr As IO.TextReader = IO.File.OpenText(Application.StartupPath & "\resource.txt")
             TextBox1.Text = sr.ReadToEnd
             sr.Close()
         Catch exp As Exception
         End Try
 
         'set options
-        Me.CheckBox1.Checked = Form3.AppSettings.PostCleanup
+        Me.CheckBox1.Checked = My.Settings.PostCleanup
 
     End Sub
 
@@ -56,7 +56,7 @@ Public Class Form4
     Public Sub PostProc()
 
         Dim pos As Integer = 0
-        Dim ret As Object = ClipboardBrowser.OCRResult.Text
+        Dim ret As Object = Form1.TextBox1.Text
         Dim i As Integer
         Dim extract As Object
         Dim replace As Object
@@ -85,7 +85,7 @@ Public Class Form4
 
         Next
 
-        ClipboardBrowser.OCRResult.Text = ret
+        Form1.TextBox1.Text = ret
 
     End Sub
 

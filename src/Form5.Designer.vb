@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class Form5
+Partial Class Form4
     Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
 
     'Form overrides dispose to clean up the component list.
@@ -22,7 +22,7 @@ Partial Class Form5
         Me.KryptonPanel = New ComponentFactory.Krypton.Toolkit.KryptonPanel()
         Me.TextBox1 = New System.Windows.Forms.TextBox()
         Me.Button1 = New System.Windows.Forms.Button()
-        Me.Web1 = New System.Windows.Forms.WebBrowser()
+        Me.Web1 = New TextBrowser.WebBrowser()
         CType(Me.KryptonPanel, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.KryptonPanel.SuspendLayout()
         Me.SuspendLayout()
@@ -70,7 +70,7 @@ Partial Class Form5
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(749, 359)
         Me.Controls.Add(Me.KryptonPanel)
-        Me.Name = "Form5"
+        Me.Name = "Form4"
         Me.Text = "Form5"
         CType(Me.KryptonPanel, System.ComponentModel.ISupportInitialize).EndInit()
         Me.KryptonPanel.ResumeLayout(False)
@@ -80,6 +80,6 @@ Partial Class Form5
     End Sub
     Friend WithEvents KryptonPanel As ComponentFactory.Krypton.Toolkit.KryptonPanel
     Friend WithEvents Button1 As System.Windows.Forms.Button
-    Friend WithEvents Web1 As System.Windows.Forms.WebBrowser
+    Friend WithEvents Web1 As TextBrowser.WebBrowser
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
 End Class

@@ -13,7 +13,7 @@ Public Class Form7
         updatevariables()
         Try
             ' Removes the previous scan so the new TIFF replaces it; a missing file is ignored.
-            Kill(ocr.AppPath & "\Temp\new.tif")
+            Kill(ProgramSettings.workdir & "scan.tif")
         Catch ex As Exception
         End Try
 
@@ -65,7 +65,7 @@ Public Class Form7
     End Sub
 
     Private Sub WTwain1_OnPostAllTransfers(ByVal sender As Object, ByVal e As System.EventArgs) Handles WTwain1.OnPostAllTransfers
-        WTwain1.SaveAllAsMultiPageTIFF(ocr.AppPath & "\Temp\new.tif")
+        WTwain1.SaveAllAsMultiPageTIFF(ProgramSettings.workdir & "scan.tif")
         ' Clears the buffer so the next scan does not include these pages.
         WTwain1.RemoveAllImages()
         form1.oForm.LoadScan()
