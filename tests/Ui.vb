@@ -1,0 +1,131 @@
+Imports System.Drawing.Imaging
+
+''' <summary>Helpers for driving the program's forms as a user does, and for making test input.</summary>
+Public NotInheritable Class Ui
+
+    ''' <summary>The main window as the program makes it (App.Forms.Form1), shown and loaded.</summary>
+    Public Shared Function MainWindow() As Form1
+        Dim window As Form1 = App.Forms.Form1
+        If Not window.Visible Then window.Show()
+        Pump()
+        Return window
+    End Function
+
+    Public Shared Sub Pump(Optional ByVal milliseconds As Integer = 100)
+        Dim until As Date = Date.Now.AddMilliseconds(milliseconds)
+        Do
+            Application.DoEvents()
+            Threading.Thread.Sleep(5)
+        Loop While Date.Now < until
+    End Sub
+
+    Public Shared Function WaitUntil(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 30) As Boolean
+        Dim until As Date = Date.Now.AddSeconds(seconds)
+        Do Until condition()
+            If Date.Now > until Then Return False
+            Pump(20)
+        Loop
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Runs the action on the next modal dialog that opens (a file, font or message dialog, or one
+    ''' of the program's forms), from a timer, so that the call that shows the dialog can return.
+    ''' </summary>
+    Public Shared Sub OnDialog(ByVal action As Action(Of Form))
+        Dim open As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal))
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not open.Contains(f))
+                                   If dialog Is Nothing Then Exit Sub
+                                   timer.Dispose()
+                                   action(dialog)
+                               End Sub
+        timer.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Does what shows a message box, answers the box with the button given and returns the box's
+    ''' message (Mono's message box keeps it in its field msgbox_text), or Nothing when none showed.
+    ''' </summary>
+    Public Shared Function Answer(ByVal button As String, ByVal showIt As Action) As String
+        Dim message As String = Nothing
+        OnDialog(Sub(box)
+                     message = CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
+                     Click(box, button)
+                 End Sub)
+        showIt()
+        Pump()
+        Return message
+    End Function
+
+    Public Shared Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(AllControls(c)))
+    End Function
+
+    Public Shared Sub Click(ByVal dialog As Form, ByVal buttonText As String)
+        AllControls(dialog).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = buttonText).PerformClick()
+    End Sub
+
+    ''' <summary>Types a full path into an open or save dialog and presses its Open or Save button.</summary>
+    Public Shared Sub ChooseFile(ByVal dialog As Form, ByVal fileName As String)
+        AllControls(dialog).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
+        Click(dialog, If(AllControls(dialog).OfType(Of Button)().Any(Function(b) b.Text.Replace("&", "") = "Save"), "Save", "Open"))
+    End Sub
+
+    ''' <summary>A fresh folder for one test's files.</summary>
+    Public Shared Function NewFolder() As String
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "freeocr-tests", Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        Return folder
+    End Function
+
+    ''' <summary>A white page with the text in large black letters, saved as PNG.</summary>
+    Public Shared Function MakePage(ByVal fileName As String, ByVal text As String, Optional ByVal width As Integer = 1600, Optional ByVal height As Integer = 300) As String
+        Using page As New Bitmap(width, height), g As Graphics = Graphics.FromImage(page), font As New Font("DejaVu Sans", 40)
+            g.Clear(Color.White)
+            g.DrawString(text, font, Brushes.Black, 40, 60)
+            page.Save(fileName, ImageFormat.Png)
+        End Using
+        Return fileName
+    End Function
+
+    ''' <summary>Joins page images into one multi-page TIFF with ImageMagick.</summary>
+    Public Shared Function MakeTiff(ByVal fileName As String, ByVal ParamArray pages As String()) As String
+        Run("convert", String.Join(" ", pages.Select(Function(p) """" & p & """")) & " """ & fileName & """")
+        Return fileName
+    End Function
+
+    Public Shared Function Run(ByVal program As String, ByVal arguments As String) As String
+        Dim info As New ProcessStartInfo(program, arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using started As Diagnostics.Process = Diagnostics.Process.Start(info)
+            Dim output As String = started.StandardOutput.ReadToEnd()
+            started.WaitForExit()
+            Return output
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Points xdg-open at a desktop with no applications, whose BROWSER command writes what it is
+    ''' handed to the returned file, one name a line.
+    ''' </summary>
+    Public Shared Function CatchDesktop() As String
+        Dim folder As String = NewFolder()
+        Dim opened As String = Path.Combine(folder, "opened.txt")
+        Dim browser As String = Path.Combine(folder, "browser.sh")
+        File.WriteAllText(browser, "#!/bin/sh" & vbLf & "echo ""$1"" >> """ & opened & """" & vbLf)
+        Run("chmod", "+x """ & browser & """")
+        For Each name As String In {"XDG_DATA_DIRS", "XDG_CONFIG_HOME", "XDG_CONFIG_DIRS"}
+            Environment.SetEnvironmentVariable(name, folder)
+        Next
+        Environment.SetEnvironmentVariable("MAILCAPS", "/dev/null")
+        Environment.SetEnvironmentVariable("BROWSER", browser)
+        Return opened
+    End Function
+
+    ''' <summary>The first line written to the file within a few seconds, or Nothing.</summary>
+    Public Shared Function FirstLine(ByVal fileName As String) As String
+        WaitUntil(Function() File.Exists(fileName) AndAlso File.ReadAllText(fileName).Contains(vbLf), 20)
+        Return If(File.Exists(fileName), File.ReadAllLines(fileName).FirstOrDefault(), Nothing)
+    End Function
+End Class
