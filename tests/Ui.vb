@@ -29,14 +29,15 @@ Public NotInheritable Class Ui
     End Function
 
     ''' <summary>
-    ''' Runs the action on the next modal dialog that opens (a file, font or message dialog, or one
-    ''' of the program's forms), from a timer, so that the call that shows the dialog can return.
+    ''' Runs the action on the next modal dialog of the kind that opens (Mono's DialogForm of a file
+    ''' or font dialog, its MessageBoxForm, or one of the program's forms), from a timer, so that the
+    ''' call that shows the dialog can return.
     ''' </summary>
-    Public Shared Sub OnDialog(ByVal action As Action(Of Form))
+    Public Shared Sub OnDialog(ByVal kind As String, ByVal action As Action(Of Form))
         Dim open As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal))
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub()
-                                   Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not open.Contains(f))
+                                   Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso f.GetType().Name = kind AndAlso Not open.Contains(f))
                                    If dialog Is Nothing Then Exit Sub
                                    timer.Dispose()
                                    action(dialog)
@@ -50,7 +51,7 @@ Public NotInheritable Class Ui
     ''' </summary>
     Public Shared Function Answer(ByVal button As String, ByVal showIt As Action) As String
         Dim message As String = Nothing
-        OnDialog(Sub(box)
+        OnDialog("MessageBoxForm", Sub(box)
                      message = CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
                      Click(box, button)
                  End Sub)
