@@ -344,6 +344,7 @@ Public Class Form1
         ' once scan.bmp has been written.
         En1.Undo()
         ProgramSettings.language = combo1.Text
+        If combo1.SelectedIndex = 0 Then ProgramSettings.language = "eng"
         System.Windows.Forms.Application.DoEvents()
 
         ' Old output is deleted so that a failed engine run leaves no temp.txt. The Exists check
