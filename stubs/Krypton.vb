@@ -36,6 +36,15 @@ Namespace ComponentFactory.Krypton.Toolkit
         Inherits Form
 
         Public Property TextExtra() As String
+
+        ''' <summary>
+        ''' Mono's ShowDialog disables every open form, the dialog itself too when it was shown
+        ''' before (a hidden form stays open), so a dialog enables itself again as it shows.
+        ''' </summary>
+        Protected Overrides Sub OnVisibleChanged(ByVal e As EventArgs)
+            MyBase.OnVisibleChanged(e)
+            If Visible AndAlso Modal Then Enabled = True
+        End Sub
     End Class
 
     Public Class KryptonPanel

@@ -1,0 +1,51 @@
+''' <summary>Job 12: Text Post Processing, its rules file and its option.</summary>
+Public Class PostProcessingTests
+    Private ReadOnly rulesFile As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "resource.txt")
+
+    Public Sub OkSavesTheRulesResetReloadsThemAndSoDoesTheNextStart()
+        File.Delete(rulesFile)
+        Dim window As Form1 = Ui.MainWindow()
+        Ui.OnDialog("Form5", Sub(dialog)
+                                 App.Forms.Form5.TextBox1.Text = "teh = the"
+                                 App.Forms.Form5.CheckBox1.Checked = True
+                                 Ui.Click(dialog, "OK")
+                             End Sub)
+        window.TextPostProcessingToolStripMenuItem.PerformClick()
+        Assert.Equal("teh = the" & Environment.NewLine, File.ReadAllText(rulesFile))
+        Assert.True(App.Settings.PostCleanup)
+        Ui.OnDialog("Form5", Sub(dialog)
+                                 App.Forms.Form5.TextBox1.Text = "unsaved = edit"
+                                 Ui.Click(dialog, "Reset")
+                             End Sub)
+        window.TextPostProcessingToolStripMenuItem.PerformClick()
+        Assert.Equal("teh = the" & Environment.NewLine, App.Forms.Form5.TextBox1.Text)
+        ' The next start: settings saved on exit, and the forms made anew.
+        window.ExitToolStripMenuItem.PerformClick()
+        App.Forms.Form5.Dispose()
+        App.Settings.Reload()
+        Ui.MainWindow()
+        Assert.Equal("teh = the" & Environment.NewLine, App.Forms.Form5.TextBox1.Text)
+        Assert.True(App.Forms.Form5.CheckBox1.Checked)
+    End Sub
+
+    Public Sub TheLinkAppliesTheRulesToTheTextAtOnce()
+        Dim window As Form1 = Ui.MainWindow()
+        window.TextBox1.Text = "teh cat"
+        Ui.OnDialog("Form5", Sub(dialog)
+                                 App.Forms.Form5.TextBox1.Text = "teh = the"
+                                 Dim link As Control = App.Forms.Form5.KryptonLinkLabel1
+                                 Dim middle As Point = link.PointToScreen(New Point(link.Width \ 2, link.Height \ 2))
+                                 Ui.Run("xdotool", "mousemove " & middle.X & " " & middle.Y & " click 1")
+                             End Sub)
+        window.TextPostProcessingToolStripMenuItem.PerformClick()
+        Assert.Equal("the cat", window.TextBox1.Text)
+    End Sub
+
+    Public Sub RulesApplyInOrderCaseSensitiveAndOnlyWithASpaceBeforeTheEqualsSign()
+        Dim window As Form1 = Ui.MainWindow()
+        window.TextBox1.Text = "teh Cat cat a=b x"
+        App.Forms.Form5.TextBox1.Text = String.Join(vbCrLf, "teh = the", "", "no rule here", "a=b", "  cat = dog  ", "the = THE", "x =")
+        App.Forms.Form5.PostProc()
+        Assert.Equal("THE Cat dog a=b ", window.TextBox1.Text)
+    End Sub
+End Class
