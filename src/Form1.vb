@@ -110,7 +110,7 @@ Public Class Form1
     End Sub
 
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
-        Form2.ShowDialog()
+        Form7.ShowDialog()
     End Sub
 
     Sub scan()
@@ -128,7 +128,7 @@ Public Class Form1
     End Sub
 
     Private Sub TwainScanToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TwainScanToolStripMenuItem.Click
-        Form2.ShowDialog()
+        Form7.ShowDialog()
     End Sub
 
     Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton6.Click

@@ -128,7 +128,7 @@ Partial Class Form7
         Me.KryptonButton2.Name = "KryptonButton2"
         Me.KryptonButton2.Size = New System.Drawing.Size(112, 30)
         Me.KryptonButton2.TabIndex = 6
-        Me.KryptonButton2.Values.Text = "Quick Scan"
+        Me.KryptonButton2.Values.Text = "Cancel"
         '
         'KryptonButton1
         '
@@ -136,13 +136,13 @@ Partial Class Form7
         Me.KryptonButton1.Name = "KryptonButton1"
         Me.KryptonButton1.Size = New System.Drawing.Size(116, 30)
         Me.KryptonButton1.TabIndex = 5
-        Me.KryptonButton1.Values.Text = "Cancel"
+        Me.KryptonButton1.Values.Text = "Quick Scan"
         '
         'combo3
         '
         Me.combo3.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.combo3.DropDownWidth = 159
-        Me.combo3.Items.AddRange(New Object() {"Letter", "A4", "Legal"})
+        Me.combo3.Items.AddRange(New Object() {"A4", "Letter", "Legal"})
         Me.combo3.Location = New System.Drawing.Point(35, 175)
         Me.combo3.Name = "combo3"
         Me.combo3.Size = New System.Drawing.Size(159, 21)

@@ -50,7 +50,7 @@ Module Runner
                                                        If e.Data.StartsWith("FAIL ") Then Threading.Interlocked.Increment(failed) : Threading.Interlocked.Increment(reported)
                                                    End Sub
                 run.BeginOutputReadLine()
-                If Not run.WaitForExit(600000) Then run.Kill()
+                If Not run.WaitForExit(300000) Then run.Kill()
                 run.WaitForExit()
             End Using
             ' A test that never reported (the class's process hung or crashed) counts as failed.
