@@ -36,9 +36,13 @@ Public NotInheritable Class Ui
     Public Shared Sub OnDialog(ByVal kind As String, ByVal action As Action(Of Form))
         Dim open As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal))
         Dim timer As New Timer With {.Interval = 100}
+        Dim seen As Date = Date.MaxValue
         AddHandler timer.Tick, Sub()
                                    Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso f.GetType().Name = kind AndAlso Not open.Contains(f))
                                    If dialog Is Nothing Then Exit Sub
+                                   ' Half a second to settle: Mono fills in a file dialog after it shows.
+                                   If seen = Date.MaxValue Then seen = Date.Now
+                                   If Date.Now < seen.AddMilliseconds(500) Then Exit Sub
                                    timer.Dispose()
                                    action(dialog)
                                End Sub
@@ -129,4 +133,26 @@ Public NotInheritable Class Ui
         WaitUntil(Function() File.Exists(fileName) AndAlso File.ReadAllText(fileName).Contains(vbLf), 20)
         Return If(File.Exists(fileName), File.ReadAllLines(fileName).FirstOrDefault(), Nothing)
     End Function
+
+    ''' <summary>
+    ''' Serves the folder with the stand-in web server on a free port of this machine and points the
+    ''' program's web requests at it through the http_proxy setting (read at the first request).
+    ''' </summary>
+    Public Shared Function ServeSite(ByVal root As String) As WebServer.SiteServer
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        Dim port As Integer = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+        probe.Stop()
+        Dim site As New WebServer.SiteServer(root, port)
+        site.Start()
+        Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:" & port & "/")
+        Return site
+    End Function
+
+    ''' <summary>Writes a file of a test-made site: root/host/path.</summary>
+    Public Shared Sub SiteFile(ByVal root As String, ByVal address As String, ByVal content As String)
+        Dim local As String = Path.Combine(root, address.Replace("/"c, Path.DirectorySeparatorChar))
+        Directory.CreateDirectory(Path.GetDirectoryName(local))
+        File.WriteAllText(local, content)
+    End Sub
 End Class

@@ -1,0 +1,58 @@
+''' <summary>Jobs 14 and 16, and Form3 without a connection: the program's sites, served by the stand-in server.</summary>
+Public Class WebTests
+    Private Shared ReadOnly root As String = Ui.NewFolder()
+    Private Shared site As WebServer.SiteServer
+
+    Private Function CheckFinds(ByVal version As String) As Boolean
+        Ui.SiteFile(root, "www.ocrsite.example/newversion.txt", version & vbLf)
+        Dim window As Form1 = Ui.MainWindow()
+        window.UpdateButton.Visible = False
+        Dim done As Boolean = False
+        AddHandler window.Thread1.RunWorkerCompleted, Sub() done = True
+        window.Thread1.RunWorkerAsync()
+        Ui.WaitUntil(Function() done)
+        Return window.UpdateButton.Visible
+    End Function
+
+    Public Sub TheUpdateCheckFiveSecondsAfterStartShowsUpdateAvailable()
+        site = Ui.ServeSite(root)
+        Ui.SiteFile(root, "www.ocrsite.example/newversion.txt", App.Settings.IntVersion + 1 & vbLf)
+        Dim window As Form1 = Ui.MainWindow()
+        Ui.Pump(4000)
+        Assert.False(window.UpdateButton.Visible)
+        Assert.True(Ui.WaitUntil(Function() window.UpdateButton.Visible, 10))
+    End Sub
+
+    Public Sub AboutShowsThePagesTextThenItsHtml()
+        Dim html As String = "<html><head><title>T</title></head><body><h1>About us</h1><p>Free &amp; simple</p></body></html>"
+        Ui.SiteFile(root, "www.testpage.example/index.html", html)
+        Dim text As String = Nothing
+        Ui.OnDialog("Form4", Sub(dialog)
+                                 Ui.WaitUntil(Function() App.Forms.Form4.TextBox1.Text <> String.Empty, 10)
+                                 text = App.Forms.Form4.TextBox1.Text
+                                 App.Forms.Form4.Button1.PerformClick()
+                                 dialog.Close()
+                             End Sub)
+        Ui.MainWindow().AboutFreeToolStripMenuItem.PerformClick()
+        Assert.Equal("About us" & vbCrLf & "Free & simple", text)
+        Assert.Equal(html, App.Forms.Form4.TextBox1.Text)
+    End Sub
+    Public Sub TheButtonStaysHiddenForTheSameOrAnOlderVersionOrNoSite()
+        Assert.False(CheckFinds(App.Settings.IntVersion.ToString()))
+        Assert.False(CheckFinds((App.Settings.IntVersion - 1).ToString()))
+        Assert.True(CheckFinds((App.Settings.IntVersion + 1).ToString()))
+        site.Stop()
+        Assert.False(CheckFinds((App.Settings.IntVersion + 1).ToString()))
+    End Sub
+
+    Public Sub DownloadLanguagesSaysSoWhenTheSiteCantBeReached()
+        Dim closer As New Timer With {.Interval = 100}
+        AddHandler closer.Tick, Sub()
+                                    If App.Forms.Form3.Label1.Text <> "Found languages" Then Exit Sub
+                                    closer.Dispose()
+                                    App.Forms.Form3.Close()
+                                End Sub
+        closer.Start()
+        Assert.Equal("Could not connect to the internet.", Ui.Answer("OK", Sub() App.Forms.Form3.ShowDialog()))
+    End Sub
+End Class
