@@ -2,20 +2,6 @@
 Public Class ImageTests
     Private ReadOnly folder As String = Ui.NewFolder()
 
-    Private Shared Sub Open(ByVal window As Form1, ByVal fileName As String)
-        Ui.OnDialog("DialogForm", Sub(dialog) Ui.ChooseFile(dialog, fileName))
-        window.OpenToolStripButton.PerformClick()
-        Ui.Pump()
-    End Sub
-
-    ''' <summary>The displayed bitmap, read back through the control's own BMP writer.</summary>
-    Private Function Shown(ByVal window As Form1) As Bitmap
-        Dim copy As String = Path.Combine(folder, Guid.NewGuid().ToString("N") & ".bmp")
-        window.En1.SetIOProperty("BITSPERPIXEL", 24)
-        window.En1.SaveToFileBMP(copy)
-        Return New Bitmap(copy)
-    End Function
-
     ''' <summary>A page with a black square in its top left corner.</summary>
     Private Function MarkedPage(ByVal width As Integer, ByVal height As Integer) As String
         Dim fileName As String = Path.Combine(folder, "marked" & width & ".png")
@@ -29,7 +15,7 @@ Public Class ImageTests
 
     Public Sub OpenImageDoublesANarrowPictureAndShowsItsSize()
         Dim window As Form1 = Ui.MainWindow()
-        Open(window, MarkedPage(700, 300))
+        Ui.OpenImage(window, MarkedPage(700, 300))
         Assert.Equal(1400, window.En1.BitmapWidth)
         Assert.Equal(600, window.En1.BitmapHeight)
         Assert.Equal("Width :  700 Height :  300", window.statuslabel.Text)
@@ -39,7 +25,7 @@ Public Class ImageTests
 
     Public Sub ResampleBoundsOfOpenAndOfTheScan()
         Dim window As Form1 = Ui.MainWindow()
-        Open(window, MarkedPage(1400, 300))
+        Ui.OpenImage(window, MarkedPage(1400, 300))
         Assert.Equal(1400, window.En1.BitmapWidth)
         ' The scan is doubled below 1400 and halved above 4000, after the doubling.
         For Each size As Integer() In {New Integer() {1300, 2600}, New Integer() {5000, 2500}}
@@ -54,7 +40,7 @@ Public Class ImageTests
         Dim before As Integer = window.En1.BitmapWidth
         Dim broken As String = Path.Combine(folder, "broken.png")
         File.WriteAllText(broken, "not a picture")
-        Dim message As String = Ui.Answer("OK", Sub() Open(window, broken))
+        Dim message As String = Ui.Answer("OK", Sub() Ui.OpenImage(window, broken))
         Assert.False(String.IsNullOrEmpty(message))
         Assert.Equal(before, window.En1.BitmapWidth)
         Assert.Equal(1, ProgramSettings.maxpages)
@@ -63,7 +49,7 @@ Public Class ImageTests
     Public Sub NextAndPreviousPageThroughATiff()
         Dim window As Form1 = Ui.MainWindow()
         Dim tiff As String = Ui.MakeTiff(Path.Combine(folder, "three.tif"), MarkedPage(1500, 200), MarkedPage(1600, 200), MarkedPage(1700, 200))
-        Open(window, tiff)
+        Ui.OpenImage(window, tiff)
         Assert.Equal("Page  1 of  3", window.Label1.Text)
         Assert.Equal(1500, window.En1.BitmapWidth)
         window.ToolStripButton4.PerformClick()
@@ -82,7 +68,7 @@ Public Class ImageTests
 
     Public Sub FitZoomAndRotate()
         Dim window As Form1 = Ui.MainWindow()
-        Open(window, MarkedPage(1600, 400))
+        Ui.OpenImage(window, MarkedPage(1600, 400))
         Dim view As Size = window.En1.ClientSize
         window.ToolStripButton7.PerformClick()
         Assert.Equal(view.Width / 1600 * 100, window.En1.Zoom, 3)
@@ -104,13 +90,13 @@ Public Class ImageTests
         Assert.Equal(9, window.En1.Zoom)
         ' Rotate Left takes the top left corner to the bottom left, Rotate Right back again.
         window.ToolStripButton8.PerformClick()
-        Using turned As Bitmap = Shown(window)
+        Using turned As Bitmap = Ui.Shown(window)
             Assert.Equal(New Size(400, 1600), turned.Size)
             Assert.Equal(0, turned.GetPixel(10, 1590).R)
             Assert.Equal(255, turned.GetPixel(10, 10).R)
         End Using
         window.ToolStripButton9.PerformClick()
-        Using back As Bitmap = Shown(window)
+        Using back As Bitmap = Ui.Shown(window)
             Assert.Equal(New Size(1600, 400), back.Size)
             Assert.Equal(0, back.GetPixel(10, 10).R)
         End Using
@@ -118,14 +104,13 @@ Public Class ImageTests
 
     Public Sub DragSelectsThenCopyCropAndCancel()
         Dim window As Form1 = Ui.MainWindow()
-        Open(window, MarkedPage(1600, 1600))
-        Dim corner As Point = window.En1.PointToScreen(Point.Empty)
-        Dim scale As Double = window.En1.Zoom / 100
-        Ui.Run("xdotool", String.Format("mousemove {0} {1} mousedown 1 mousemove {2} {3} mousemove {4} {5} mouseup 1", corner.X + 2, corner.Y + 2, corner.X + 60, corner.Y + 60, corner.X + 2 + CInt(200 * scale), corner.Y + 2 + CInt(100 * scale)))
-        Assert.True(Ui.WaitUntil(Function() window.En1.Selected, 5))
+        Ui.OpenImage(window, MarkedPage(1600, 1600))
+        Ui.Drag(window, New Point(8, 8), New Point(208, 108))
+        Assert.True(window.En1.Selected)
         Ui.Pump(300)
         ' The right button opens the selection menu.
-        Ui.Run("xdotool", String.Format("mousemove {0} {1} click 3", corner.X + 300, corner.Y + 300))
+        Dim inside As Point = window.En1.PointToScreen(New Point(100, 100))
+        Ui.Run("xdotool", "mousemove " & inside.X & " " & inside.Y & " click 3")
         Assert.True(Ui.WaitUntil(Function() window.cmenu1.Visible, 5))
         window.cmenu1.Close()
         window.CopySelectionToClipboardToolStripMenuItem.PerformClick()
@@ -137,15 +122,15 @@ Public Class ImageTests
         window.CropImageToolStripMenuItem.PerformClick()
         Assert.Equal(copied.Size, New Size(window.En1.BitmapWidth, window.En1.BitmapHeight))
         Assert.False(window.En1.Selected)
-        Ui.Run("xdotool", String.Format("mousemove {0} {1} mousedown 1 mousemove {2} {3} mouseup 1", corner.X + 2, corner.Y + 2, corner.X + 30, corner.Y + 30))
-        Assert.True(Ui.WaitUntil(Function() window.En1.Selected, 5))
+        Ui.Drag(window, New Point(8, 8), New Point(108, 108))
+        Assert.True(window.En1.Selected)
         window.CancelToolStripMenuItem.PerformClick()
         Assert.False(window.En1.Selected)
     End Sub
 
     Public Sub SaveImageWritesAJpeg()
         Dim window As Form1 = Ui.MainWindow()
-        Open(window, MarkedPage(1600, 400))
+        Ui.OpenImage(window, MarkedPage(1600, 400))
         Dim saved As String = Path.Combine(folder, "saved.jpg")
         Ui.OnDialog("DialogForm", Sub(dialog) Ui.ChooseFile(dialog, saved))
         window.ToolStripButton19.PerformClick()

@@ -2,12 +2,6 @@
 Public Class OcrTests
     Private ReadOnly folder As String = Ui.NewFolder()
 
-    Private Shared Sub Open(ByVal window As Form1, ByVal fileName As String)
-        Ui.OnDialog("DialogForm", Sub(dialog) Ui.ChooseFile(dialog, fileName))
-        window.OpenToolStripButton.PerformClick()
-        Ui.Pump()
-    End Sub
-
     Private Function Page(ByVal text As String) As String
         Return Ui.MakePage(Path.Combine(folder, Guid.NewGuid().ToString("N") & ".png"), text)
     End Function
@@ -27,7 +21,7 @@ Public Class OcrTests
             g.FillRectangle(Brushes.Red, 0, 250, 1600, 50)
             marked.Save(fileName)
         End Using
-        Open(window, fileName)
+        Ui.OpenImage(window, fileName)
         window.TextBox1.Text = "Before" & vbCrLf
         window.combo1.SelectedIndex = 0
         window.OCRCurrentPageToolStripMenuItem.PerformClick()
@@ -37,9 +31,7 @@ Public Class OcrTests
             scan.Position = 28
             Assert.Equal(8, scan.ReadByte())
         End Using
-        window.En1.SetIOProperty("BITSPERPIXEL", 24)
-        window.En1.SaveToFileBMP(Path.Combine(folder, "shown.bmp"))
-        Using shown As New Bitmap(Path.Combine(folder, "shown.bmp"))
+        Using shown As Bitmap = Ui.Shown(window)
             Assert.Equal(Color.FromArgb(255, 0, 0).ToArgb(), shown.GetPixel(10, 280).ToArgb())
         End Using
     End Sub
@@ -51,7 +43,7 @@ Public Class OcrTests
             App.Forms.Form1.Close()
             App.Settings.lang = 0
             Dim window As Form1 = Ui.MainWindow()
-            Open(window, Page("Größe und Straße"))
+            Ui.OpenImage(window, Page("Größe und Straße"))
             window.TextBox1.Clear()
             window.combo1.SelectedIndex = 1
             window.OCRCurrentPageToolStripMenuItem.PerformClick()
@@ -72,12 +64,10 @@ Public Class OcrTests
             g.DrawString("Lower words", font, Brushes.Black, 40, 400)
             two.Save(fileName)
         End Using
-        Open(window, fileName)
+        Ui.OpenImage(window, fileName)
         window.TextBox1.Clear()
-        Dim corner As Point = window.En1.PointToScreen(Point.Empty)
-        Dim scale As Double = window.En1.Zoom / 100
-        Ui.Run("xdotool", String.Format("mousemove {0} {1} mousedown 1 mousemove {2} {3} mousemove {4} {5} mouseup 1", corner.X + 1, corner.Y + 1, corner.X + 20, corner.Y + 20, corner.X + CInt(1000 * scale), corner.Y + CInt(250 * scale)))
-        Assert.True(Ui.WaitUntil(Function() window.En1.Selected, 5))
+        Ui.Drag(window, New Point(4, 4), New Point(1000, 250))
+        Assert.True(window.En1.Selected)
         window.StartOCRProcessToolStripMenuItem.PerformClick()
         Assert.Equal("Upper words", Words(window.TextBox1.Text))
         ' The crop and the gray copy are both taken back, and the selection is gone.
@@ -87,7 +77,7 @@ Public Class OcrTests
 
     Public Sub OcrAllPagesReadsEveryPageThenPostProcessesOnce()
         Dim window As Form1 = Ui.MainWindow()
-        Open(window, Ui.MakeTiff(Path.Combine(folder, "two.tif"), Page("First page"), Page("Second page")))
+        Ui.OpenImage(window, Ui.MakeTiff(Path.Combine(folder, "two.tif"), Page("First page"), Page("Second page")))
         window.TextBox1.Clear()
         App.Forms.Form5.TextBox1.Text = "page = page!"
         App.Forms.Form5.CheckBox1.Checked = True
@@ -103,7 +93,7 @@ Public Class OcrTests
     Public Sub TheProgressWindowsButtonStopsBeforeTheNextPage()
         Dim window As Form1 = Ui.MainWindow()
         App.Forms.Form5.CheckBox1.Checked = False
-        Open(window, Ui.MakeTiff(Path.Combine(folder, "stop.tif"), Page("First page"), Page("Second page")))
+        Ui.OpenImage(window, Ui.MakeTiff(Path.Combine(folder, "stop.tif"), Page("First page"), Page("Second page")))
         window.TextBox1.Clear()
         Dim stopper As New Timer With {.Interval = 20}
         AddHandler stopper.Tick, Sub()

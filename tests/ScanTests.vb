@@ -42,9 +42,7 @@ Public Class ScanTests
         Assert.Equal(3, ProgramSettings.maxpages)
         Assert.Equal("Page  1 of  3", window.Label1.Text)
         ' The pages were scanned in gray.
-        window.En1.SetIOProperty("BITSPERPIXEL", 24)
-        window.En1.SaveToFileBMP(Path.Combine(empty, "shown.bmp"))
-        Using shown As New Bitmap(Path.Combine(empty, "shown.bmp"))
+        Using shown As Bitmap = Ui.Shown(window)
             Dim pixel As Color = shown.GetPixel(1550, 25)
             Assert.True(pixel.R = pixel.G AndAlso pixel.G = pixel.B AndAlso pixel.R < 200, pixel.ToString())
         End Using

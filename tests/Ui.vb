@@ -155,4 +155,28 @@ Public NotInheritable Class Ui
         Directory.CreateDirectory(Path.GetDirectoryName(local))
         File.WriteAllText(local, content)
     End Sub
+
+    ''' <summary>Opens an image through the toolbar's Open Image/PDF and its file dialog.</summary>
+    Public Shared Sub OpenImage(ByVal window As Form1, ByVal fileName As String)
+        OnDialog("DialogForm", Sub(dialog) ChooseFile(dialog, fileName))
+        window.OpenToolStripButton.PerformClick()
+        Pump()
+    End Sub
+
+    ''' <summary>Drags with the left button over the picture, between two of its pixels.</summary>
+    Public Shared Sub Drag(ByVal window As Form1, ByVal fromPixel As Point, ByVal toPixel As Point)
+        Dim corner As Point = window.En1.PointToScreen(Point.Empty)
+        Dim scale As Double = window.En1.Zoom / 100
+        Dim screen As Func(Of Point, String) = Function(p) (corner.X + CInt(p.X * scale)) & " " & (corner.Y + CInt(p.Y * scale))
+        Run("xdotool", "mousemove " & screen(fromPixel) & " mousedown 1 mousemove " & screen(New Point((fromPixel.X + toPixel.X) \ 2, (fromPixel.Y + toPixel.Y) \ 2)) & " mousemove " & screen(toPixel) & " mouseup 1")
+        WaitUntil(Function() window.En1.Selected, 5)
+    End Sub
+
+    ''' <summary>The displayed bitmap, read back through the picture control's BMP writer.</summary>
+    Public Shared Function Shown(ByVal window As Form1) As Bitmap
+        Dim copy As String = Path.Combine(NewFolder(), "shown.bmp")
+        window.En1.SetIOProperty("BITSPERPIXEL", 24)
+        window.En1.SaveToFileBMP(copy)
+        Return New Bitmap(copy)
+    End Function
 End Class
