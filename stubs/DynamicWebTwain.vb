@@ -20,7 +20,6 @@ Namespace AxDYNAMICWEBTWAINCTRLLib
         Private Shared ReadOnly pageExtensions As String() = {".bmp", ".gif", ".jpeg", ".jpg", ".png", ".tif", ".tiff"}
         Private ReadOnly pages As New List(Of Bitmap)
         Private sourceOpen As Boolean
-        Private scanArea As RectangleF
 
         Public Property OcxState() As AxHost.State
         Public Property Unit() As Integer
@@ -58,9 +57,8 @@ Namespace AxDYNAMICWEBTWAINCTRLLib
             sourceOpen = True
         End Sub
 
-        ''' <summary>The scan area in Unit (inches); pages are taken at their own size.</summary>
+        ''' <summary>The scan area in Unit (inches): not applied, the pages are taken at their own size.</summary>
         Public Sub SetImageLayout(ByVal left As Single, ByVal top As Single, ByVal right As Single, ByVal bottom As Single)
-            scanArea = RectangleF.FromLTRB(left, top, right, bottom)
         End Sub
 
         ''' <summary>
