@@ -39,11 +39,14 @@ Namespace ComponentFactory.Krypton.Toolkit
 
         ''' <summary>
         ''' Mono's ShowDialog disables every open form, the dialog itself too when it was shown
-        ''' before (a hidden form stays open), so a dialog enables itself again as it shows.
+        ''' before (a hidden form stays open), so a dialog enables itself again as it shows. Mono
+        ''' enables the other forms again only when a dialog result is set, so hiding a dialog sets
+        ''' Cancel, which ends the dialog as hiding does on Windows.
         ''' </summary>
         Protected Overrides Sub OnVisibleChanged(ByVal e As EventArgs)
             MyBase.OnVisibleChanged(e)
             If Visible AndAlso Modal Then Enabled = True
+            If Not Visible AndAlso Modal AndAlso DialogResult = DialogResult.None Then DialogResult = DialogResult.Cancel
         End Sub
     End Class
 

@@ -46,9 +46,12 @@ Public Class ScanTests
             Dim pixel As Color = shown.GetPixel(1550, 25)
             Assert.True(pixel.R = pixel.G AndAlso pixel.G = pixel.B AndAlso pixel.R < 200, pixel.ToString())
         End Using
+        ' The main window takes input again: Next Page by a real click.
+        Assert.True(window.Enabled)
+        Ui.Press(window.ToolStrip2, window.ToolStripButton4.Bounds)
+        Assert.True(Ui.WaitUntil(Function() window.Label1.Text = "Page  2 of  3", 5), window.Label1.Text)
         window.TextBox1.Clear()
         window.combo1.SelectedIndex = 0
-        window.ToolStripButton4.PerformClick()
         window.OCRCurrentPageToolStripMenuItem.PerformClick()
         Assert.Equal("Scanned second", window.TextBox1.Text.Trim())
         ' The choices are there when the dialog opens again, and Cancel closes it.
@@ -61,5 +64,6 @@ Public Class ScanTests
         window.TwainScanToolStripMenuItem.PerformClick()
         Assert.Equal({1, 1, 1}, choices)
         Assert.False(App.Forms.Form7.Visible)
+        Assert.True(window.Enabled)
     End Sub
 End Class

@@ -72,6 +72,17 @@ Public NotInheritable Class Ui
         AllControls(dialog).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = buttonText).PerformClick()
     End Sub
 
+    ''' <summary>
+    ''' Presses the left button with real input (xdotool) on the middle of the control, or of an area
+    ''' of it such as a tool strip item's bounds, then moves the pointer off any tooltip it raises.
+    ''' </summary>
+    Public Shared Sub Press(ByVal control As Control, Optional ByVal area As Rectangle = Nothing)
+        If area.IsEmpty Then area = control.ClientRectangle
+        Dim middle As Point = control.PointToScreen(New Point(area.X + area.Width \ 2, area.Y + area.Height \ 2))
+        Run("xdotool", "mousemove " & middle.X & " " & middle.Y & " click 1 mousemove 0 0")
+        Pump()
+    End Sub
+
     ''' <summary>Types a full path into an open or save dialog and presses its Open or Save button.</summary>
     Public Shared Sub ChooseFile(ByVal dialog As Form, ByVal fileName As String)
         AllControls(dialog).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
