@@ -1,31 +1,63 @@
 ''' <summary>Job 18: Download Languages (Form3), which restarts the program when done.</summary>
 Public Class LanguageDownloadTests
 
-    Public Sub TheChosenLanguageIsSavedInTheLanguageFolderAndTheProgramRestarts()
+    Public Sub TheChosenLanguageIsSavedAndTheProgramEndsThenOneNewCopyShowsItsWindow()
         Dim root As String = Ui.NewFolder()
         Ui.SiteFile(root, "www.quickpdflibrary.com/ocr-lang/fra.zip", "fra data")
         Ui.SiteFile(root, "www.quickpdflibrary.com/ocr-lang/ita.zip", "ita data")
         Ui.ServeSite(root)
-        Dim restarted As String = Path.Combine(Ui.NewFolder(), "restarted.txt")
-        Environment.SetEnvironmentVariable(Runner.RestartMarker, restarted)
+        App.Settings.lang = 0
+        App.Settings.Save()
+        Dim log As String = Path.Combine(Ui.NewFolder(), "copies.txt")
         Dim saved As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "otheroptions", "fra.zip")
-        Dim download As Form3 = Nothing
-        Dim listed As String() = Nothing
+        Dim info As New ProcessStartInfo("mono", """" & Reflection.Assembly.GetEntryAssembly().Location & """") With {.UseShellExecute = False}
+        info.EnvironmentVariables(Runner.CopiesLog) = log
+        Dim old As Diagnostics.Process = Diagnostics.Process.Start(info)
+        Dim newCopy As Diagnostics.Process = Nothing
         Try
-            Ui.OnDialog("Form3", Sub(dialog)
-                                     download = CType(dialog, Form3)
-                                     Ui.WaitUntil(Function() download.Label1.Text = "Found languages")
-                                     listed = download.ListBox1.Items.Cast(Of String)().ToArray()
-                                     download.ListBox1.SelectedItem = "fra"
-                                     download.KryptonButton1.PerformClick()
-                                 End Sub)
-            Ui.MainWindow().DownloadLanguagesToolStripMenuItem.PerformClick()
-            Assert.Equal({"fra", "ita"}, listed)
-            Assert.Equal("All done! Please restart the application.", download.KryptonLabel3.Text)
+            ' The running copy ends by itself, its settings saved.
+            Assert.True(old.WaitForExit(90000), "the old copy did not end")
+            Assert.Equal(0, old.ExitCode)
             Assert.Equal("fra data", File.ReadAllText(saved))
-            Assert.True(Ui.WaitUntil(Function() File.Exists(restarted), 20))
+            App.Settings.Reload()
+            Assert.Equal(1, App.Settings.lang)
+            ' One new copy starts and shows its main window: it is not turned away as a second one.
+            Assert.True(Ui.WaitUntil(Function() File.ReadAllLines(log).Length = 4, 90), File.ReadAllText(log))
+            Dim lines As String() = File.ReadAllLines(log)
+            Assert.Equal({old.Id.ToString(), "fra ita", "All done! Please restart the application."}, lines.Take(3))
+            newCopy = Diagnostics.Process.GetProcessById(CInt(lines(3)))
+            Assert.False(newCopy.HasExited)
         Finally
+            If Not old.HasExited Then old.Kill()
+            If newCopy IsNot Nothing Then newCopy.Kill()
             File.Delete(saved)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' A copy of the program in a process of its own, started by its own entry point as FreeOCR.exe
+    ''' starts it. When its main window shows, it writes its process id to the log; the first copy
+    ''' then downloads fra through Download Languages and writes the languages listed and the
+    ''' message shown.
+    ''' </summary>
+    Public Shared Function RunCopy(ByVal log As String, ByVal args As String()) As Integer
+        Dim window As Form1 = App.Forms.Form1
+        AddHandler window.Shown, Sub()
+                                     Dim first As Boolean = Not File.Exists(log)
+                                     File.AppendAllText(log, Diagnostics.Process.GetCurrentProcess().Id & vbLf)
+                                     If Not first Then Exit Sub
+                                     App.Settings.lang = 1
+                                     Ui.OnDialog("Form3", Sub(dialog)
+                                                              Dim download As Form3 = CType(dialog, Form3)
+                                                              Ui.WaitUntil(Function() download.Label1.Text = "Found languages")
+                                                              File.AppendAllText(log, String.Join(" ", download.ListBox1.Items.Cast(Of String)()) & vbLf)
+                                                              download.ListBox1.SelectedItem = "fra"
+                                                              download.KryptonButton1.PerformClick()
+                                                              File.AppendAllText(log, download.KryptonLabel3.Text & vbLf)
+                                                          End Sub)
+                                     window.DownloadLanguagesToolStripMenuItem.PerformClick()
+                                 End Sub
+        GetType(Form1).Assembly.EntryPoint.Invoke(Nothing, New Object() {args})
+        Return 0
+    End Function
 End Class

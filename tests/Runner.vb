@@ -7,15 +7,13 @@ Imports System.Reflection
 ''' Ends with the line "N passed, N failed".
 ''' </summary>
 Module Runner
-    ' Set by a test that makes the program restart itself: the restarted copy only records its start.
-    Public Const RestartMarker As String = "FREEOCR_TESTS_RESTART_MARKER"
+    ' Set by a test that runs the program in processes of its own: this exe then runs as a copy of
+    ' the program (LanguageDownloadTests.RunCopy), and so does every copy the program restarts.
+    Public Const CopiesLog As String = "FREEOCR_TESTS_COPIES_LOG"
 
     <STAThread()>
     Function Main(ByVal args As String()) As Integer
-        If Environment.GetEnvironmentVariable(RestartMarker) IsNot Nothing Then
-            File.WriteAllText(Environment.GetEnvironmentVariable(RestartMarker), String.Join(" ", args))
-            Return 0
-        End If
+        If Environment.GetEnvironmentVariable(CopiesLog) IsNot Nothing Then Return LanguageDownloadTests.RunCopy(Environment.GetEnvironmentVariable(CopiesLog), args)
         Dim classes = GetType(Runner).Assembly.GetTypes().Where(Function(t) t.IsPublic AndAlso t.Name.EndsWith("Tests")).OrderBy(Function(t) t.Name).ToList()
         If args.Length = 0 Then Return RunAll(classes)
         For Each test As MethodInfo In Tests(classes.Single(Function(t) t.Name = args(0)))

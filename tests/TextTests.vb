@@ -25,7 +25,7 @@ Public Class TextTests
         window.TextBox1.Text = "first" & vbCrLf & "second"
         window.ToolStripButton3.PerformClick()
         Ui.Pump()
-        Dim word As Form = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.Text = "Document - Word")
+        Dim word As Form = Windows.Forms.Application.OpenForms.Cast(Of Form)().Single(Function(f) f.Text = "Document - Word")
         Assert.True(word.Visible)
         Assert.Equal("first" & vbLf & "second", word.Controls.OfType(Of TextBox)().Single().Text)
     End Sub

@@ -14,7 +14,7 @@ Public NotInheritable Class Ui
     Public Shared Sub Pump(Optional ByVal milliseconds As Integer = 100)
         Dim until As Date = Date.Now.AddMilliseconds(milliseconds)
         Do
-            Application.DoEvents()
+            Windows.Forms.Application.DoEvents()
             Threading.Thread.Sleep(5)
         Loop While Date.Now < until
     End Sub
@@ -34,11 +34,11 @@ Public NotInheritable Class Ui
     ''' call that shows the dialog can return.
     ''' </summary>
     Public Shared Sub OnDialog(ByVal kind As String, ByVal action As Action(Of Form))
-        Dim open As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal))
+        Dim open As New HashSet(Of Form)(Windows.Forms.Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal))
         Dim timer As New Timer With {.Interval = 100}
         Dim seen As Date = Date.MaxValue
         AddHandler timer.Tick, Sub()
-                                   Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso f.GetType().Name = kind AndAlso Not open.Contains(f))
+                                   Dim dialog As Form = Windows.Forms.Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso f.GetType().Name = kind AndAlso Not open.Contains(f))
                                    If dialog Is Nothing Then Exit Sub
                                    ' Half a second to settle: Mono fills in a file dialog after it shows.
                                    If seen = Date.MaxValue Then seen = Date.Now
