@@ -37,12 +37,13 @@ Module ProgramSettings
     End Sub
 
     ''' <summary>
-    ''' Shows the font dialog and returns the chosen font. Cancel throws, so the callers assign
-    ''' nothing and the text boxes keep their fonts.
+    ''' Shows the font dialog and returns a copy of the chosen font, which the dialog does not
+    ''' dispose when it is used again. Cancel throws, so the callers assign nothing and the text
+    ''' boxes keep their fonts.
     ''' </summary>
     Public Function FontDlg(ByVal dialog As FontDialog) As Font
         If dialog.ShowDialog() <> DialogResult.OK Then Throw New OperationCanceledException("No font was chosen.")
-        Return dialog.Font
+        Return New Font(dialog.Font, dialog.Font.Style)
     End Function
 
 

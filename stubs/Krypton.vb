@@ -41,11 +41,19 @@ Namespace ComponentFactory.Krypton.Toolkit
         ''' Mono's ShowDialog disables every open form, the dialog itself too when it was shown
         ''' before (a hidden form stays open), so a dialog enables itself again as it shows. Mono
         ''' enables the other forms again only when a dialog result is set, so hiding a dialog sets
-        ''' Cancel, which ends the dialog as hiding does on Windows.
+        ''' Cancel, which ends the dialog as hiding does on Windows. Mono raises a drop-down item's
+        ''' Click while the drop-down still holds the mouse capture, and lets it go for a dialog only,
+        ''' so a form shown from that Click lets it go too, or its first press would only release it.
         ''' </summary>
         Protected Overrides Sub OnVisibleChanged(ByVal e As EventArgs)
             MyBase.OnVisibleChanged(e)
             If Visible AndAlso Modal Then Enabled = True
+            If Visible AndAlso Not Modal Then
+                Dim grab As Object() = {IntPtr.Zero, False, Rectangle.Empty}
+                GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("GrabInfo", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, grab)
+                Dim holder As Control = Control.FromHandle(CType(grab(0), IntPtr))
+                If holder IsNot Nothing Then holder.Capture = False
+            End If
             If Not Visible AndAlso Modal AndAlso DialogResult = DialogResult.None Then DialogResult = DialogResult.Cancel
         End Sub
     End Class

@@ -10,6 +10,13 @@ Public Class OcrTests
         Return String.Join(" ", text.Split({" "c, vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries))
     End Function
 
+    ''' <summary>The OCR button, then OCR All Pages in its drop-down, by real clicks; returns when the run ends.</summary>
+    Private Shared Sub PressOcrAllPages(ByVal window As Form1)
+        Ui.Press(window.ToolStrip1, window.ToolStripButton2.Bounds)
+        Assert.True(Ui.WaitUntil(Function() window.ToolStripButton2.DropDown.Visible, 5))
+        Ui.Press(window.ToolStripButton2.DropDown, window.OCRAllPagesToolStripMenuItem.Bounds)
+    End Sub
+
     Public Sub OcrCurrentPageInEnglishAddsTheWordsAndRestoresThePicture()
         App.Settings.PostCleanup = False
         Dim window As Form1 = Ui.MainWindow()
@@ -83,7 +90,7 @@ Public Class OcrTests
         App.Forms.Form5.CheckBox1.Checked = True
         Dim progress As New List(Of String)
         AddHandler App.Forms.Form6.KryptonLabel1.TextChanged, Sub(s, e) progress.Add(App.Forms.Form6.KryptonLabel1.Text)
-        window.OCRAllPagesToolStripMenuItem.PerformClick()
+        PressOcrAllPages(window)
         Assert.Equal("First page! Second page!", Words(window.TextBox1.Text))
         Assert.Equal({"Working on page :  1", "Working on page :  2"}, progress)
         Assert.False(App.Forms.Form6.Visible)
@@ -99,10 +106,10 @@ Public Class OcrTests
         AddHandler stopper.Tick, Sub()
                                      If Not App.Forms.Form6.Visible Then Exit Sub
                                      stopper.Stop()
-                                     App.Forms.Form6.KryptonButton1.PerformClick()
+                                     Ui.Press(App.Forms.Form6.KryptonButton1)
                                  End Sub
         stopper.Start()
-        window.OCRAllPagesToolStripMenuItem.PerformClick()
+        PressOcrAllPages(window)
         Assert.Equal("First page", Words(window.TextBox1.Text))
         Assert.False(ProgramSettings.stopper)
     End Sub

@@ -30,6 +30,17 @@ Public Class TextTests
         Assert.Equal("first" & vbLf & "second", word.Controls.OfType(Of TextBox)().Single().Text)
     End Sub
 
+    ''' <summary>Settings > Change Font: the family picked in the dialog's list by a real click, then the button; the pane is drawn again.</summary>
+    Private Shared Sub ChooseFont(ByVal window As Form1, ByVal family As String, ByVal button As String)
+        Ui.OnDialog("DialogForm", Sub(dialog)
+                                      Dim list As ListBox = Ui.AllControls(dialog).OfType(Of ListBox)().First(Function(l) l.FindStringExact(family) >= 0)
+                                      Ui.Press(list, list.GetItemRectangle(list.FindStringExact(family)))
+                                      Ui.Click(dialog, button)
+                                  End Sub)
+        window.ChangeFontToolStripMenuItem.PerformClick()
+        window.TextBox1.Refresh()
+    End Sub
+
     Public Sub ChangeFontCancelKeepsItResetRestoresTheDefault()
         Dim window As Form1 = Ui.MainWindow()
         Dim before As Font = window.TextBox1.Font
@@ -45,12 +56,17 @@ Public Class TextTests
             Assert.Equal("DejaVu Serif", box.Font.Name)
             Assert.Equal(14.0F, box.Font.Size)
         Next
+        ' Another family picked in the dialog, then Cancel: the pane still draws with its font.
+        ChooseFont(window, "DejaVu Sans", "Cancel")
+        Assert.Equal("DejaVu Serif", window.TextBox1.Font.Name)
+        ChooseFont(window, "DejaVu Sans Mono", "OK")
+        Assert.Equal("DejaVu Sans Mono", App.Forms.Form5.TextBox1.Font.Name)
         ' The font is kept across runs: Exit saves it.
         window.ExitToolStripMenuItem.PerformClick()
         App.Settings.Reload()
-        Assert.Equal("DejaVu Serif", App.Settings.fontused.Name)
+        Assert.Equal("DejaVu Sans Mono", App.Settings.fontused.Name)
         window = Ui.MainWindow()
-        Assert.Equal("DejaVu Serif", window.TextBox1.Font.Name)
+        Assert.Equal("DejaVu Sans Mono", window.TextBox1.Font.Name)
         window.ResetFontToDefaultToolStripMenuItem.PerformClick()
         Assert.Equal(App.Settings.deffont, window.TextBox1.Font)
         Assert.Equal(App.Settings.deffont, App.Forms.Form5.TextBox1.Font)

@@ -74,12 +74,12 @@ Public NotInheritable Class Ui
 
     ''' <summary>
     ''' Presses the left button with real input (xdotool) on the middle of the control, or of an area
-    ''' of it such as a tool strip item's bounds, then moves the pointer off any tooltip it raises.
+    ''' of it such as a tool strip item's bounds, and leaves the pointer there, as a user does.
     ''' </summary>
     Public Shared Sub Press(ByVal control As Control, Optional ByVal area As Rectangle = Nothing)
         If area.IsEmpty Then area = control.ClientRectangle
         Dim middle As Point = control.PointToScreen(New Point(area.X + area.Width \ 2, area.Y + area.Height \ 2))
-        Run("xdotool", "mousemove " & middle.X & " " & middle.Y & " click 1 mousemove 0 0")
+        Run("xdotool", "mousemove " & middle.X & " " & middle.Y & " click 1")
         Pump()
     End Sub
 
