@@ -202,6 +202,7 @@ Public Class Form1
     Private Sub LoadAction()
         On Error Resume Next
 
+        od1.FileName = String.Empty
         od1.ShowDialog()
         If od1.FileName = String.Empty Then Exit Sub
         ProgramSettings.scanpage = 1
@@ -398,6 +399,7 @@ Public Class Form1
 
     Private Sub SaveToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripButton.Click
 
+        sd1.FileName = String.Empty
         sd1.ShowDialog()
         If sd1.FileName = String.Empty Then Exit Sub
 
@@ -654,6 +656,7 @@ Public Class Form1
     End Sub
 
     Private Sub ToolStripButton19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton19.Click
+        sd2.FileName = String.Empty
         sd2.ShowDialog()
         If sd2.FileName = String.Empty Then Exit Sub
         En1.SaveToFileJpeg(sd2.FileName)

@@ -78,6 +78,11 @@ Namespace ComponentFactory.Krypton.Toolkit
     Public Class KryptonLabel
         Inherits Label
 
+        ''' <summary>Sized to its text, as the toolkit's controls are by default.</summary>
+        Public Sub New()
+            AutoSize = True
+        End Sub
+
         Public ReadOnly Property Values() As ControlValues = New ControlValues(Me)
 
         Private style As LabelStyle
@@ -97,6 +102,11 @@ Namespace ComponentFactory.Krypton.Toolkit
     Public Class KryptonCheckBox
         Inherits CheckBox
 
+        ''' <summary>Sized to its text, as the toolkit's controls are by default.</summary>
+        Public Sub New()
+            AutoSize = True
+        End Sub
+
         Public ReadOnly Property Values() As ControlValues = New ControlValues(Me)
 
         Public Property LabelStyle() As LabelStyle
@@ -112,6 +122,7 @@ Namespace ComponentFactory.Krypton.Toolkit
             ForeColor = Color.Blue
             Font = New Font(Font, FontStyle.Underline)
             Cursor = Cursors.Hand
+            AutoSize = True
         End Sub
 
         Public ReadOnly Property Values() As ControlValues = New ControlValues(Me)

@@ -59,7 +59,7 @@ Namespace TextBrowser
 
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
             MyBase.OnPaint(e)
-            TextRenderer.DrawText(e.Graphics, Document.Body.InnerText, Font, ClientRectangle, ForeColor, TextFormatFlags.WordBreak)
+            TextRenderer.DrawText(e.Graphics, Document.Body.InnerText, Font, ClientRectangle, ForeColor, TextFormatFlags.WordBreak Or TextFormatFlags.NoPrefix)
         End Sub
     End Class
 

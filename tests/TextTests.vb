@@ -8,7 +8,14 @@ Public Class TextTests
         Dim saved As String = Path.Combine(folder, "text.txt")
         Ui.OnDialog("DialogForm", Sub(dialog) Ui.ChooseFile(dialog, saved))
         window.SaveTextToolStripMenuItem1.PerformClick()
-        Assert.Equal(New Byte() {&HEF, &HBB, &HBF}.Concat(Text.Encoding.UTF8.GetBytes("Größe" & vbCrLf & "line two" & Environment.NewLine)), File.ReadAllBytes(saved))
+        Dim written As Byte() = File.ReadAllBytes(saved)
+        Assert.Equal(New Byte() {&HEF, &HBB, &HBF}.Concat(Text.Encoding.UTF8.GetBytes("Größe" & vbCrLf & "line two" & Environment.NewLine)), written)
+        ' Cancel on the next Save Text leaves the file as it was.
+        window.TextBox1.AppendText(" more")
+        Ui.OnDialog("DialogForm", Sub(dialog) Ui.Click(dialog, "Cancel"))
+        window.SaveTextToolStripMenuItem1.PerformClick()
+        Assert.Equal(written, File.ReadAllBytes(saved))
+        window.TextBox1.Text = "Größe" & vbCrLf & "line two"
         window.CopyTextToClipboardToolStripMenuItem.PerformClick()
         Assert.Equal("Größe" & vbCrLf & "line two", Clipboard.GetText())
         window.RemoveLineBreaksToolStripMenuItem.PerformClick()
