@@ -33,9 +33,7 @@ Public Class PostProcessingTests
         window.TextBox1.Text = "teh cat"
         Ui.OnDialog("Form5", Sub(dialog)
                                  App.Forms.Form5.TextBox1.Text = "teh = the"
-                                 Dim link As Control = App.Forms.Form5.KryptonLinkLabel1
-                                 Dim middle As Point = link.PointToScreen(New Point(link.Width \ 2, link.Height \ 2))
-                                 Ui.Run("xdotool", "mousemove " & middle.X & " " & middle.Y & " click 1")
+                                 Ui.Press(App.Forms.Form5.KryptonLinkLabel1)
                              End Sub)
         window.TextPostProcessingToolStripMenuItem.PerformClick()
         Assert.Equal("the cat", window.TextBox1.Text)
