@@ -21,6 +21,9 @@ Public Class Form5
             sw.Flush()
             sw.Close()
         Catch exp As Exception
+            ' The form stays open with the edits, so the user can try again or Reset.
+            MsgBox(exp.Message)
+            Exit Sub
         End Try
 
         'set options

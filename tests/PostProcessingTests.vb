@@ -4,13 +4,21 @@ Public Class PostProcessingTests
 
     Public Sub OkSavesTheRulesResetReloadsThemAndSoDoesTheNextStart()
         File.Delete(rulesFile)
+        ' A rules file that can't be written: OK says so and keeps the form open with the edits.
+        Directory.CreateDirectory(rulesFile)
+        Dim failure As String = Nothing, keptOpen As Boolean = False
         Dim window As Form1 = Ui.MainWindow()
         Ui.OnDialog("Form5", Sub(dialog)
                                  App.Forms.Form5.TextBox1.Text = "teh = the"
                                  App.Forms.Form5.CheckBox1.Checked = True
+                                 failure = Ui.Answer("OK", Sub() Ui.Click(dialog, "OK"))
+                                 keptOpen = dialog.Visible AndAlso App.Forms.Form5.TextBox1.Text = "teh = the"
+                                 Directory.Delete(rulesFile)
                                  Ui.Click(dialog, "OK")
                              End Sub)
         window.TextPostProcessingToolStripMenuItem.PerformClick()
+        Assert.Contains("resource.txt", failure)
+        Assert.True(keptOpen)
         Assert.Equal("teh = the" & Environment.NewLine, File.ReadAllText(rulesFile))
         Assert.True(App.Settings.PostCleanup)
         Ui.OnDialog("Form5", Sub(dialog)
