@@ -29,8 +29,14 @@ Public Class Form3
             aFile.DownloadFile(LocalFileName, ProgramSettings.scandir & "\" & FileName)
         Catch ex As HttpListenerException
             Console.WriteLine("Error accessing resource at Line # 27 Code : " & LocalFileName + " ==> " + ex.Message)
+            KryptonLabel3.Visible = False
+            MsgBox("Could not download " & FileName & ": " & ex.Message)
+            Exit Sub
         Catch ex As Exception
             Console.WriteLine("Error accessing resource at Line # 27 Code : " & LocalFileName + " ==> " + ex.Message)
+            KryptonLabel3.Visible = False
+            MsgBox("Could not download " & FileName & ": " & ex.Message)
+            Exit Sub
         End Try
 
         KryptonLabel3.Text = "All done! Please restart the application."
@@ -61,7 +67,7 @@ Public Class Form3
         Dim rawpage As String = String.Empty
         Dim NewFileName As String = String.Empty
         Dim Start As Integer = 0
-        Dim readme As Stream
+        Dim readme As Stream = Nothing
         Try
             ' read HTML page source. 
             WebClient.Headers.Add("user-agent", "Mozilla/4.0 (compatible; MSIE 6.0; " & _
@@ -83,10 +89,12 @@ Public Class Form3
                 End If
                 line = sr.ReadLine()
             Loop
-            readme.Close()
         Catch
-            MsgBox("Could not connect to the internet.")
+            ' The caller tells the user, and does not report languages found.
+            Throw
         Finally
+            If readme IsNot Nothing Then readme.Close()
+            WebClient.Dispose()
         End Try
     End Sub
 

@@ -46,13 +46,18 @@ Public Class WebTests
     End Sub
 
     Public Sub DownloadLanguagesSaysSoWhenTheSiteCantBeReached()
+        ' Closes the form once the message has been answered and the Shown handler has ended.
         Dim closer As New Timer With {.Interval = 100}
+        Dim boxSeen As Boolean = False
         AddHandler closer.Tick, Sub()
-                                    If App.Forms.Form3.Label1.Text <> "Found languages" Then Exit Sub
+                                    Dim boxOpen As Boolean = Windows.Forms.Application.OpenForms.Cast(Of Form)().Any(Function(f) f.GetType().Name = "MessageBoxForm")
+                                    boxSeen = boxSeen OrElse boxOpen
+                                    If Not boxSeen OrElse boxOpen Then Exit Sub
                                     closer.Dispose()
                                     App.Forms.Form3.Close()
                                 End Sub
         closer.Start()
         Assert.Equal("Could not connect to the internet.", Ui.Answer("OK", Sub() App.Forms.Form3.ShowDialog()))
+        Assert.Equal("Reading internet...", App.Forms.Form3.Label1.Text)
     End Sub
 End Class
