@@ -38,8 +38,10 @@ Public Class Form7
                 Select Case combo4.SelectedIndex
                     Case 0
                         .IfFeederEnabled = False
+                        .IfDuplexEnabled = False
                     Case 1
                         .IfFeederEnabled = True
+                        .IfDuplexEnabled = False
                     Case 2
                         .IfFeederEnabled = True
                         .IfDuplexEnabled = True
