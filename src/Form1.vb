@@ -781,7 +781,8 @@ Public Class Form1
             ' Val returns 0 for text that is not numeric, so a bad first line never shows the
             ' button. For example, IntVersion 10 with a line of "11" shows it.
             iver = Val(dls)
-            If My.Settings.IntVersion < iver Then UpdateButton.Visible = True
+            ' This runs on the worker's thread, so the button is shown on the window's own thread.
+            If My.Settings.IntVersion < iver Then Invoke(New Action(Sub() UpdateButton.Visible = True))
             st.Close()
             Exit Sub
         Catch XH As Exception
