@@ -1,6 +1,3 @@
-''' <summary>
-''' Handles binds this; renaming KryptonButton1 needs this clause updated.
-''' </summary>
 Public Class Form6
 
 

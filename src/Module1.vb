@@ -31,7 +31,7 @@ Module ProgramSettings
     Public stopper As Boolean
     Public fontdialog As FontDialog
 
-    ''' <summary>Prepares what the jobs read and nothing else sets up: the font dialog.</summary>
+    ''' <summary>Creates the font dialog that Change Font shows.</summary>
     Public Sub loadneeded()
         fontdialog = New FontDialog()
     End Sub

@@ -1,4 +1,4 @@
-''' <summary>Jobs 2, 3, 5, 6 and 7: opening, paging, viewing, selecting and saving images.</summary>
+''' <summary>Opening, paging, viewing, selecting and saving images.</summary>
 Public Class ImageTests
     Private ReadOnly folder As String = Ui.NewFolder()
 

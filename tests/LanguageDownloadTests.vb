@@ -1,4 +1,4 @@
-''' <summary>Job 18: Download Languages (Form3), which restarts the program when done.</summary>
+''' <summary>Download Languages (Form3), which restarts the program when done.</summary>
 Public Class LanguageDownloadTests
 
     Public Sub TheChosenLanguageIsSavedAndTheProgramEndsThenOneNewCopyShowsItsWindow()

@@ -1,4 +1,4 @@
-''' <summary>Jobs 15 and 10: what the program hands to the desktop (through xdg-open to BROWSER).</summary>
+''' <summary>What the program hands to the desktop (through xdg-open to BROWSER).</summary>
 Public Class LinkTests
 
     Public Sub OnlineHelpHandsItsAddressToTheDesktop()

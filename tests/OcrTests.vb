@@ -1,4 +1,4 @@
-''' <summary>Jobs 8 and 9: OCR of the current page, of a selection and of all pages, with Tesseract.</summary>
+''' <summary>OCR of the current page, of a selection and of all pages, with Tesseract.</summary>
 Public Class OcrTests
     Private ReadOnly folder As String = Ui.NewFolder()
 

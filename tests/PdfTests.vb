@@ -1,4 +1,4 @@
-''' <summary>Job 4: Open PDF, behind the PDF library's licence check, and the check itself.</summary>
+''' <summary>Open PDF, behind the PDF library's licence check, and the check itself.</summary>
 Public Class PdfTests
     Private ReadOnly folder As String = Ui.NewFolder()
 

@@ -1,4 +1,4 @@
-''' <summary>Job 12: Text Post Processing, its rules file and its option.</summary>
+''' <summary>Text Post Processing, its rules file and its option.</summary>
 Public Class PostProcessingTests
     Private ReadOnly rulesFile As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "resource.txt")
 

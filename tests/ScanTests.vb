@@ -1,4 +1,4 @@
-''' <summary>Job 13: Twain Scan, through the scanner settings dialog (Form7) and the scanner stand-in.</summary>
+''' <summary>Twain Scan, through the scanner settings dialog (Form7) and the scanner stand-in.</summary>
 Public Class ScanTests
 
     ''' <summary>A folder of page images for the scanner stand-in, each with a red square and its words.</summary>

@@ -1,4 +1,4 @@
-''' <summary>Job 1, the start; job 17, Exit.</summary>
+''' <summary>The start, and Exit.</summary>
 Public Class StartTests
 
     Public Sub StartShowsTheSplashThenTheMainWindow()

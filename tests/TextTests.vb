@@ -1,4 +1,4 @@
-''' <summary>Jobs 10 and 11: the text pane's tools and its font.</summary>
+''' <summary>The text pane's tools and its font.</summary>
 Public Class TextTests
     Private ReadOnly folder As String = Ui.NewFolder()
 

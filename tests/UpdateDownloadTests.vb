@@ -1,4 +1,4 @@
-''' <summary>Job 14: clicking Update Available, which closes the program on Yes.</summary>
+''' <summary>Clicking Update Available, which closes the program on Yes.</summary>
 Public Class UpdateDownloadTests
 
     Public Sub YesHandsTheDownloadPageToTheDesktopAndClosesTheProgram()

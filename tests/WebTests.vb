@@ -1,4 +1,4 @@
-''' <summary>Jobs 14 and 16, and Form3 without a connection: the program's sites, served by the stand-in server.</summary>
+''' <summary>The program's sites, served by the stand-in server: the update check, About, and Form3 without a connection.</summary>
 Public Class WebTests
     Private Shared ReadOnly root As String = Ui.NewFolder()
     Private Shared site As WebServer.SiteServer
