@@ -76,16 +76,16 @@ Public Class Form1
         QP.UnlockKey("YOUR-QUICKPDF-LICENSE-KEY")
         TextBox1.Font = My.Settings.fontused
 
-        Form5.TextBox1.Font = My.Settings.fontused
+        Form4.TextBox1.Font = My.Settings.fontused
 
         loadneeded()
 
-        ' Showing Form5 at zero opacity and hiding it again creates its window without it
+        ' Showing Form4 at zero opacity and hiding it again creates its window without it
         ' appearing on screen. Opacity values above 1 are clamped, so 100 gives full opacity.
-        Form5.Opacity = 0
-        Form5.Show()
-        Form5.Hide()
-        Form5.Opacity = 100
+        Form4.Opacity = 0
+        Form4.Show()
+        Form4.Hide()
+        Form4.Opacity = 100
     End Sub
 
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
@@ -443,7 +443,7 @@ Public Class Form1
     End Sub
 
     Private Sub AboutFreeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutFreeToolStripMenuItem.Click
-        Form4.ShowDialog()
+        Form5.ShowDialog()
     End Sub
 
     Private Sub combo1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles combo1.Click
@@ -634,7 +634,7 @@ Public Class Form1
             ' If FontDlg throws, nothing is assigned and all three text boxes keep their fonts.
             My.Settings.fontused = FontDlg(ProgramSettings.fontdialog)
             TextBox1.Font = My.Settings.fontused
-            Form5.TextBox1.Font = My.Settings.fontused
+            Form4.TextBox1.Font = My.Settings.fontused
         Catch ex As Exception
         End Try
     End Sub
@@ -643,7 +643,7 @@ Public Class Form1
         Try
             TextBox1.Font = FontDlg(ProgramSettings.fontdialog)
             My.Settings.fontused = TextBox1.Font
-            Form5.TextBox1.Font = My.Settings.fontused
+            Form4.TextBox1.Font = My.Settings.fontused
         Catch ex As Exception
         End Try
 
@@ -652,7 +652,7 @@ Public Class Form1
     Private Sub ResetFontToDefaultToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetFontToDefaultToolStripMenuItem.Click
         TextBox1.Font = My.Settings.deffont
         My.Settings.fontused = TextBox1.Font
-        Form5.TextBox1.Font = My.Settings.fontused
+        Form4.TextBox1.Font = My.Settings.fontused
     End Sub
 
     Private Sub ToolStripButton19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton19.Click
@@ -684,7 +684,7 @@ Public Class Form1
     End Sub
 
     Private Sub TextPostProcessingToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextPostProcessingToolStripMenuItem.Click
-        Form5.ShowDialog()
+        Form4.ShowDialog()
     End Sub
 
     Private Sub UpdateButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateButton.Click
@@ -710,7 +710,7 @@ Public Class Form1
         StartOCR_Click()
         ToolStripButton2.Enabled = True
         My.Settings.lang = combo1.SelectedIndex
-        If Form5.CheckBox1.Checked Then Form5.PostProc()
+        If Form4.CheckBox1.Checked Then Form4.PostProc()
 
     End Sub
 
@@ -736,7 +736,7 @@ Public Class Form1
         Form6.Hide()
         My.Settings.lang = combo1.SelectedIndex
         ' Post-processing runs once after all pages, not after each page.
-        If Form5.CheckBox1.Checked Then Form5.PostProc()
+        If Form4.CheckBox1.Checked Then Form4.PostProc()
         ToolStripButton2.Enabled = True
         ProgramSettings.stopper = False
     End Sub

@@ -1,4 +1,4 @@
-Public Class Form5
+Public Class Form4
     Private Sub KryptonButton2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles KryptonButton2.Click
 
         Try

@@ -1,4 +1,4 @@
-Public Class Form4
+Public Class Form5
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 

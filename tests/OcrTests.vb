@@ -86,8 +86,8 @@ Public Class OcrTests
         Dim window As Form1 = Ui.MainWindow()
         Ui.OpenImage(window, Ui.MakeTiff(Path.Combine(folder, "two.tif"), Page("First page"), Page("Second page")))
         window.TextBox1.Clear()
-        App.Forms.Form5.TextBox1.Text = "page = page!"
-        App.Forms.Form5.CheckBox1.Checked = True
+        App.Forms.Form4.TextBox1.Text = "page = page!"
+        App.Forms.Form4.CheckBox1.Checked = True
         Dim progress As New List(Of String)
         AddHandler App.Forms.Form6.KryptonLabel1.TextChanged, Sub(s, e) progress.Add(App.Forms.Form6.KryptonLabel1.Text)
         PressOcrAllPages(window)
@@ -99,7 +99,7 @@ Public Class OcrTests
 
     Public Sub TheProgressWindowsButtonStopsBeforeTheNextPage()
         Dim window As Form1 = Ui.MainWindow()
-        App.Forms.Form5.CheckBox1.Checked = False
+        App.Forms.Form4.CheckBox1.Checked = False
         Ui.OpenImage(window, Ui.MakeTiff(Path.Combine(folder, "stop.tif"), Page("First page"), Page("Second page")))
         window.TextBox1.Clear()
         Dim stopper As New Timer With {.Interval = 20}

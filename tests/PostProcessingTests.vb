@@ -8,11 +8,11 @@ Public Class PostProcessingTests
         Directory.CreateDirectory(rulesFile)
         Dim failure As String = Nothing, keptOpen As Boolean = False
         Dim window As Form1 = Ui.MainWindow()
-        Ui.OnDialog("Form5", Sub(dialog)
-                                 App.Forms.Form5.TextBox1.Text = "teh = the"
-                                 App.Forms.Form5.CheckBox1.Checked = True
+        Ui.OnDialog("Form4", Sub(dialog)
+                                 App.Forms.Form4.TextBox1.Text = "teh = the"
+                                 App.Forms.Form4.CheckBox1.Checked = True
                                  failure = Ui.Answer("OK", Sub() Ui.Click(dialog, "OK"))
-                                 keptOpen = dialog.Visible AndAlso App.Forms.Form5.TextBox1.Text = "teh = the"
+                                 keptOpen = dialog.Visible AndAlso App.Forms.Form4.TextBox1.Text = "teh = the"
                                  Directory.Delete(rulesFile)
                                  Ui.Click(dialog, "OK")
                              End Sub)
@@ -21,27 +21,27 @@ Public Class PostProcessingTests
         Assert.True(keptOpen)
         Assert.Equal("teh = the" & Environment.NewLine, File.ReadAllText(rulesFile))
         Assert.True(App.Settings.PostCleanup)
-        Ui.OnDialog("Form5", Sub(dialog)
-                                 App.Forms.Form5.TextBox1.Text = "unsaved = edit"
+        Ui.OnDialog("Form4", Sub(dialog)
+                                 App.Forms.Form4.TextBox1.Text = "unsaved = edit"
                                  Ui.Click(dialog, "Reset")
                              End Sub)
         window.TextPostProcessingToolStripMenuItem.PerformClick()
-        Assert.Equal("teh = the" & Environment.NewLine, App.Forms.Form5.TextBox1.Text)
+        Assert.Equal("teh = the" & Environment.NewLine, App.Forms.Form4.TextBox1.Text)
         ' The next start: settings saved on exit, and the forms made anew.
         window.ExitToolStripMenuItem.PerformClick()
-        App.Forms.Form5.Dispose()
+        App.Forms.Form4.Dispose()
         App.Settings.Reload()
         Ui.MainWindow()
-        Assert.Equal("teh = the" & Environment.NewLine, App.Forms.Form5.TextBox1.Text)
-        Assert.True(App.Forms.Form5.CheckBox1.Checked)
+        Assert.Equal("teh = the" & Environment.NewLine, App.Forms.Form4.TextBox1.Text)
+        Assert.True(App.Forms.Form4.CheckBox1.Checked)
     End Sub
 
     Public Sub TheLinkAppliesTheRulesToTheTextAtOnce()
         Dim window As Form1 = Ui.MainWindow()
         window.TextBox1.Text = "teh cat"
-        Ui.OnDialog("Form5", Sub(dialog)
-                                 App.Forms.Form5.TextBox1.Text = "teh = the"
-                                 Ui.Press(App.Forms.Form5.KryptonLinkLabel1)
+        Ui.OnDialog("Form4", Sub(dialog)
+                                 App.Forms.Form4.TextBox1.Text = "teh = the"
+                                 Ui.Press(App.Forms.Form4.KryptonLinkLabel1)
                              End Sub)
         window.TextPostProcessingToolStripMenuItem.PerformClick()
         Assert.Equal("the cat", window.TextBox1.Text)
@@ -50,8 +50,8 @@ Public Class PostProcessingTests
     Public Sub RulesApplyInOrderCaseSensitiveAndOnlyWithASpaceBeforeTheEqualsSign()
         Dim window As Form1 = Ui.MainWindow()
         window.TextBox1.Text = "teh Cat cat a=b x"
-        App.Forms.Form5.TextBox1.Text = String.Join(vbCrLf, "teh = the", "", "no rule here", "a=b", "  cat = dog  ", "the = THE", "x =")
-        App.Forms.Form5.PostProc()
+        App.Forms.Form4.TextBox1.Text = String.Join(vbCrLf, "teh = the", "", "no rule here", "a=b", "  cat = dog  ", "the = THE", "x =")
+        App.Forms.Form4.PostProc()
         Assert.Equal("THE Cat dog a=b ", window.TextBox1.Text)
     End Sub
 End Class

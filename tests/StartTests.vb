@@ -33,8 +33,8 @@ Public Class StartTests
             Assert.Equal(425, window.En1.BitmapWidth)
             Assert.Equal("Width :  425 Height :  550", window.statuslabel.Text)
             ' The post-processing form is made and loaded, but not shown.
-            Assert.True(App.Forms.Form5.IsHandleCreated)
-            Assert.False(App.Forms.Form5.Visible)
+            Assert.True(App.Forms.Form4.IsHandleCreated)
+            Assert.False(App.Forms.Form4.Visible)
         Finally
             File.Delete(deu)
         End Try

@@ -59,7 +59,7 @@ Public Class TextTests
                                       Ui.Click(dialog, "OK")
                                   End Sub)
         window.ToolStripButton18.PerformClick()
-        For Each box As TextBox In {window.TextBox1, App.Forms.Form5.TextBox1}
+        For Each box As TextBox In {window.TextBox1, App.Forms.Form4.TextBox1}
             Assert.Equal("DejaVu Serif", box.Font.Name)
             Assert.Equal(14.0F, box.Font.Size)
         Next
@@ -67,7 +67,7 @@ Public Class TextTests
         ChooseFont(window, "DejaVu Sans", "Cancel")
         Assert.Equal("DejaVu Serif", window.TextBox1.Font.Name)
         ChooseFont(window, "DejaVu Sans Mono", "OK")
-        Assert.Equal("DejaVu Sans Mono", App.Forms.Form5.TextBox1.Font.Name)
+        Assert.Equal("DejaVu Sans Mono", App.Forms.Form4.TextBox1.Font.Name)
         ' The font is kept across runs: Exit saves it.
         window.ExitToolStripMenuItem.PerformClick()
         App.Settings.Reload()
@@ -76,7 +76,7 @@ Public Class TextTests
         Assert.Equal("DejaVu Sans Mono", window.TextBox1.Font.Name)
         window.ResetFontToDefaultToolStripMenuItem.PerformClick()
         Assert.Equal(App.Settings.deffont, window.TextBox1.Font)
-        Assert.Equal(App.Settings.deffont, App.Forms.Form5.TextBox1.Font)
+        Assert.Equal(App.Settings.deffont, App.Forms.Form4.TextBox1.Font)
         Assert.Equal(App.Settings.deffont, App.Settings.fontused)
     End Sub
 End Class

@@ -27,15 +27,15 @@ Public Class WebTests
         Dim html As String = "<html><head><title>T</title></head><body><h1>About us</h1><p>Free &amp; simple</p></body></html>"
         Ui.SiteFile(root, "www.testpage.example/index.html", html)
         Dim text As String = Nothing
-        Ui.OnDialog("Form4", Sub(dialog)
-                                 Ui.WaitUntil(Function() App.Forms.Form4.TextBox1.Text <> String.Empty, 10)
-                                 text = App.Forms.Form4.TextBox1.Text
-                                 App.Forms.Form4.Button1.PerformClick()
+        Ui.OnDialog("Form5", Sub(dialog)
+                                 Ui.WaitUntil(Function() App.Forms.Form5.TextBox1.Text <> String.Empty, 10)
+                                 text = App.Forms.Form5.TextBox1.Text
+                                 App.Forms.Form5.Button1.PerformClick()
                                  dialog.Close()
                              End Sub)
         Ui.MainWindow().AboutFreeToolStripMenuItem.PerformClick()
         Assert.Equal("About us" & vbCrLf & "Free & simple", text)
-        Assert.Equal(html, App.Forms.Form4.TextBox1.Text)
+        Assert.Equal(html, App.Forms.Form5.TextBox1.Text)
     End Sub
     Public Sub TheButtonStaysHiddenForTheSameOrAnOlderVersionOrNoSite()
         Assert.False(CheckFinds(App.Settings.IntVersion.ToString()))
