@@ -5,7 +5,7 @@ Public Class Form7
 
     End Sub
 
-    Private Sub Form7_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles KryptonPanel.Paint
+    Private Sub KryptonPanel_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles KryptonPanel.Paint
 
     End Sub
     Private Sub KryptonButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonButton1.Click
@@ -74,7 +74,7 @@ Public Class Form7
         Me.Hide()
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonButton2.Click
+    Private Sub KryptonButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonButton2.Click
         Me.Hide()
 
     End Sub
