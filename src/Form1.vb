@@ -31,23 +31,23 @@ Public Class Form1
         On Error Resume Next
 
         oForm = Me
-        ProgramSettings.usecompub = False
+        ProgramSettings.pdfmode = False
         tlabel1.Visible = False
         Label1.Visible = False
         ' Selects the designer's single "English" item before the language codes found on disk are
         ' appended after it.
         combo1.SelectedIndex = 0
         ProgramSettings.scanpage = 1
-        ' scandir, workdir and ocrdir are all the same folder. Language files, scan.tif, scan.bmp,
+        ' LangFolder, workdir and ocrdir are all the same folder. Language files, scan.tif, scan.bmp,
         ' temp.bmp and temp.txt all live there.
-        ProgramSettings.scandir = Application.StartupPath & "\otheroptions\"
+        ProgramSettings.LangFolder = Application.StartupPath & "\otheroptions\"
         ProgramSettings.workdir = Application.StartupPath & "\otheroptions\"
         ProgramSettings.ocrdir = ProgramSettings.workdir
 
         ProgramSettings.langcount = 0
 
         'READ LANGUAGES
-        Dim filename As String = Dir(ProgramSettings.scandir & "*.dat", FileAttribute.Normal)
+        Dim filename As String = Dir(ProgramSettings.LangFolder & "*.dat", FileAttribute.Normal)
         Dim lang As String
         While filename <> String.Empty
             ' The language code is the first three characters of the file name, so "eng.dat" gives
@@ -124,7 +124,7 @@ Public Class Form1
         Label1.Text = "Page " & Str(ProgramSettings.scanpage) & " of " & Str(ProgramSettings.maxpages)
         Label1.Refresh()
         Timer1.Enabled = True
-        ProgramSettings.pagecount = 0
+        ProgramSettings.LabelCnt = 0
     End Sub
 
     Private Sub TwainScanToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TwainScanToolStripMenuItem.Click
@@ -216,7 +216,7 @@ Public Class Form1
         En1.Fit()
         En1.AutoFit = True
         En1.ZoomFiltered = 9
-        ProgramSettings.usecompub = False
+        ProgramSettings.pdfmode = False
         En1.AutoAdjustDPI = True
 
         ShowPageLabel()
@@ -239,7 +239,7 @@ Public Class Form1
         En1.Fit()
         En1.AutoFit = True
         En1.ZoomFiltered = 9
-        ProgramSettings.usecompub = False
+        ProgramSettings.pdfmode = False
         En1.AutoAdjustDPI = True
 
     End Sub
@@ -355,7 +355,7 @@ Public Class Form1
 
         ' Wait is True with a timeout of -1, so the UI thread blocks until the engine exits. The
         ' language is quoted so the combo text is passed as a single argument.
-        Shell(ProgramSettings.scanpath & "tesseract scan.bmp temp -l " & Chr(34) & ProgramSettings.language & Chr(34), vbHide, True, -1)
+        Shell(ProgramSettings.TessPath & "tesseract scan.bmp temp -l " & Chr(34) & ProgramSettings.language & Chr(34), vbHide, True, -1)
 
         Dim tmp As String
         tmp = ProgramSettings.ocrdir & "temp.txt"
@@ -431,7 +431,7 @@ Public Class Form1
 
     Private Sub OpenLanguageFolderToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenLanguageFolderToolStripMenuItem.Click
         On Error Resume Next
-        Process.Start(ProgramSettings.scandir)
+        Process.Start(ProgramSettings.LangFolder)
     End Sub
 
     Private Sub OpenToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -524,7 +524,7 @@ Public Class Form1
         En1.ZoomFiltered = 9
         ProgramSettings.scanpage = 1
         ' True switches Nextpage to rendering PDF pages through QP instead of reloading scanname.
-        ProgramSettings.usecompub = True
+        ProgramSettings.pdfmode = True
         ShowPageLabel()
     End Sub
 
@@ -742,14 +742,14 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Pages beyond maxpages are ignored. The usecompub flag chooses between reloading the image
+    ''' Pages beyond maxpages are ignored. The pdfmode flag chooses between reloading the image
     ''' file and rendering the PDF page.
     ''' </summary>
     Private Sub Nextpage(ByVal page As Integer)
 
         If page > ProgramSettings.maxpages Then Exit Sub
         System.Windows.Forms.Application.DoEvents()
-        If ProgramSettings.usecompub = False Then
+        If ProgramSettings.pdfmode = False Then
             LoadScan(ProgramSettings.scanname, page)
         Else
             Label1.Text = "Scanning page"

@@ -26,7 +26,7 @@ Public Class Form3
             LocalFileName = DLink
             FileName = LocalFileName.Substring(LocalFileName.LastIndexOf("/") + 1)
 
-            aFile.DownloadFile(LocalFileName, ProgramSettings.scandir & "\" & FileName)
+            aFile.DownloadFile(LocalFileName, ProgramSettings.LangFolder & "\" & FileName)
         Catch ex As HttpListenerException
             Console.WriteLine("Error accessing resource at Line # 27 Code : " & LocalFileName + " ==> " + ex.Message)
             KryptonLabel3.Visible = False

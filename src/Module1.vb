@@ -3,9 +3,9 @@ Imports System
 Module ProgramSettings
 
     Public workdir As String
-    Public scanpath As String
+    Public TessPath As String
     Public language As String
-    Public scandir As String
+    Public LangFolder As String
 
     Public TessExe As String = "tesseract.exe"
     Public InBmp As String = "ocr.bmp"
@@ -15,10 +15,10 @@ Module ProgramSettings
     Public maxpages As Integer
 
     Public resampled As Boolean
-    Public usecompub As Boolean
+    Public pdfmode As Boolean
     Public pdf_pages As Integer
 
-    Public pagecount As Integer
+    Public LabelCnt As Integer
 
     Public langlist(100) As String
     Public langcount As Integer
