@@ -61,7 +61,7 @@ Public Class Form1
         ' langlist is zero-based while the counter runs from 1, hence the i - 1.
         For ProgramSettings.i = 1 To ProgramSettings.langcount
             lang = ProgramSettings.langlist(ProgramSettings.i - 1)
-            combo1.Items.Add(lang.ToString)
+            combo1.Items.Add(lang)
         Next
         ' The saved setting is a position in the list, not a name, so it points at a different
         ' entry if the set of language files changes.
@@ -355,7 +355,7 @@ Public Class Form1
 
         ' Wait is True with a timeout of -1, so the UI thread blocks until the engine exits. The
         ' language is quoted so the combo text is passed as a single argument.
-        Shell(ProgramSettings.TessPath & "tesseract scan.bmp temp -l " & Chr(34) & ProgramSettings.language & Chr(34), vbHide, True, -1)
+        Shell(ProgramSettings.TessPath & "tesseract scan.bmp temp -l " & ControlChars.Quote & ProgramSettings.language & ControlChars.Quote, vbHide, True, -1)
 
         Dim tmp As String
         tmp = ProgramSettings.ocrdir & "temp.txt"
@@ -367,13 +367,13 @@ Public Class Form1
             str2 = String.Empty
 
             Dim i As Integer
-            Dim str66 As String
+            Dim ch As String
             ' Every CR becomes CR LF and all other characters are copied unchanged. "a", CR, "b"
             ' becomes "a", CR, LF, "b", while a CR already followed by LF gains a second LF.
             For i = 0 To Len(str1) - 1
-                str66 = str1(i)
-                If str66 = vbCr Then str66 = vbNewLine
-                str2 = str2 & str66
+                ch = str1(i)
+                If ch = vbCr Then ch = vbNewLine
+                str2 = str2 & ch
             Next
 
             ' Text is appended rather than replaced, so successive pages accumulate in the box.
@@ -459,17 +459,15 @@ Public Class Form1
 
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
         Dim wordDoc, wordApp As Object
-        Dim txt As System.Windows.Forms.TextBox = New TextBox
-        txt.Text = TextBox1.Text
         ' CR characters are stripped so the pasted text carries LF line breaks only. The user's
         ' clipboard is overwritten.
-        txt.Text = txt.Text.Replace(vbCr, String.Empty)
+        Dim txt As String = TextBox1.Text.Replace(vbCr, String.Empty)
 
         ' Errors from here on, such as Word not being installed, are skipped.
         On Error Resume Next
         If TextBox1.Text = String.Empty Then Exit Sub
 
-        My.Computer.Clipboard.SetText(txt.Text, TextDataFormat.UnicodeText)
+        My.Computer.Clipboard.SetText(txt, TextDataFormat.UnicodeText)
         'Instantiate a new Microsoft Word session.
         wordApp = CreateObject("Word.Application")
         'Set to True to make Word visible.
@@ -533,7 +531,7 @@ Public Class Form1
     End Sub
 
     Private Sub En1_OnMouseDown(ByVal sender As System.Object, ByVal e As AxImageEnXLibrary.IImageEnXEvents_OnMouseDownEvent) Handles En1.OnMouseDown
-        If e.button = 2097152 Then
+        If e.button = MouseButtons.Right Then
         End If
     End Sub
 
@@ -579,8 +577,8 @@ Public Class Form1
 
     Private Sub ToolStripButton15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton15.Click
         ' CR and LF each become a space, so a CR LF pair becomes two spaces.
-        TextBox1.Text = TextBox1.Text.Replace(Chr(&HD), Chr(32))
-        TextBox1.Text = TextBox1.Text.Replace(Chr(&HA), Chr(32))
+        TextBox1.Text = TextBox1.Text.Replace(vbCr, " ")
+        TextBox1.Text = TextBox1.Text.Replace(vbLf, " ")
 
     End Sub
 
@@ -771,7 +769,6 @@ Public Class Form1
         Dim iver As Integer
         Dim vers As String = "http://www.ocrsite.example/newversion.txt"
         Web = New WebClient
-        Dim sHTML As String = String.Empty
         Try
             Web.Headers.Add("User-Agent", "VB Update Client")
             Dim dls As String
@@ -785,7 +782,7 @@ Public Class Form1
             If My.Settings.IntVersion < iver Then Invoke(New Action(Sub() UpdateButton.Visible = True))
             st.Close()
             Exit Sub
-        Catch XH As Exception
+        Catch ex As Exception
             Exit Sub
         Finally
 
