@@ -17,23 +17,21 @@ Public Class Form3
         Application.DoEvents()
 
 
-        Dim LocalFileName As String = String.Empty
         Dim FileName As String = String.Empty
 
 
         Try
             Dim aFile As New WebClient()
-            LocalFileName = DLink
-            FileName = LocalFileName.Substring(LocalFileName.LastIndexOf("/") + 1)
+            FileName = DLink.Substring(DLink.LastIndexOf("/") + 1)
 
-            aFile.DownloadFile(LocalFileName, ProgramSettings.LangFolder & "\" & FileName)
+            aFile.DownloadFile(DLink, ProgramSettings.LangFolder & "\" & FileName)
         Catch ex As HttpListenerException
-            Console.WriteLine("Error accessing resource at Line # 27 Code : " & LocalFileName + " ==> " + ex.Message)
+            Console.WriteLine("Error accessing resource at Line # 27 Code : " & DLink + " ==> " + ex.Message)
             KryptonLabel3.Visible = False
             MsgBox("Could not download " & FileName & ": " & ex.Message)
             Exit Sub
         Catch ex As Exception
-            Console.WriteLine("Error accessing resource at Line # 27 Code : " & LocalFileName + " ==> " + ex.Message)
+            Console.WriteLine("Error accessing resource at Line # 27 Code : " & DLink + " ==> " + ex.Message)
             KryptonLabel3.Visible = False
             MsgBox("Could not download " & FileName & ": " & ex.Message)
             Exit Sub
@@ -64,7 +62,6 @@ Public Class Form3
 
     Sub downloadlang(ByVal MyUrl As String)
         Dim WebClient As New WebClient
-        Dim rawpage As String = String.Empty
         Dim NewFileName As String = String.Empty
         Dim Start As Integer = 0
         Dim readme As Stream = Nothing
