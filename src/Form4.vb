@@ -58,16 +58,14 @@ Public Class Form4
     ''' </summary>
     Public Sub PostProc()
 
-        Dim pos As Integer = 0
-        Dim ret As Object = Form1.TextBox1.Text
+        Dim ret As String = Form1.TextBox1.Text
         Dim i As Integer
-        Dim extract As Object
-        Dim replace As Object
+        Dim extract As String
+        Dim replace As String
 
         For Each l As String In TextBox1.Lines
 
-            ' pos advances with the loop, so this reads the same line as l.
-            Dim s As Object = Trim(Me.TextBox1.Lines(pos).ToString)
+            Dim s As String = Trim(l)
 
             If s <> String.Empty Then
 
@@ -75,16 +73,14 @@ Public Class Form4
 
                 If i > 0 Then
 
-                    extract = Trim(s.ToString.Substring(0, i - 1))
-                    replace = Trim(s.ToString.Substring(i + 1, s.ToString.Length - i - 1))
+                    extract = Trim(s.Substring(0, i - 1))
+                    replace = Trim(s.Substring(i + 1, s.Length - i - 1))
 
-                    ret = ret.ToString.Replace(extract, replace)
+                    ret = ret.Replace(extract, replace)
 
                 End If
 
             End If
-
-            pos = pos + 1
 
         Next
 
