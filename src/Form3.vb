@@ -25,11 +25,6 @@ Public Class Form3
             FileName = DLink.Substring(DLink.LastIndexOf("/") + 1)
 
             aFile.DownloadFile(DLink, ProgramSettings.LangFolder & "\" & FileName)
-        Catch ex As HttpListenerException
-            Console.WriteLine("Error accessing resource at Line # 27 Code : " & DLink + " ==> " + ex.Message)
-            KryptonLabel3.Visible = False
-            MsgBox("Could not download " & FileName & ": " & ex.Message)
-            Exit Sub
         Catch ex As Exception
             Console.WriteLine("Error accessing resource at Line # 27 Code : " & DLink + " ==> " + ex.Message)
             KryptonLabel3.Visible = False
